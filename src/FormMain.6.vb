@@ -25,7 +25,7 @@ Partial Public Class FormMain
 
         ' Pumps UI messages until the transfer flag is cleared and status has left NULL. The loop
         ' ends only when both conditions are false.
-        While DataTransfer Or status = STATUS.NULL
+        While DataTransfer Or status = DISCONNECTED
             My.Application.DoEvents()
         End While
         ' Blocks the UI thread for half a second between two table reads.
@@ -37,7 +37,7 @@ Partial Public Class FormMain
         DataGridCustomers.SelectAll()
         GetRecords(1)
 
-        While DataTransfer Or status = STATUS.NULL
+        While DataTransfer Or status = DISCONNECTED
             My.Application.DoEvents()
         End While
 
@@ -49,7 +49,7 @@ Partial Public Class FormMain
             DataGridCategories.SelectAll()
             GetRecords(2)
 
-            While DataTransfer Or status = STATUS.NULL
+            While DataTransfer Or status = DISCONNECTED
                 My.Application.DoEvents()
             End While
         End If
@@ -172,7 +172,7 @@ Partial Public Class FormMain
         DataTransfer = False
 
         If FormTrasmissione.IsOpen Then FormTrasmissione.Close()
-        status = STATUS.NULL
+        status = DISCONNECTED
         verifyTimeout = 0
         ' Commits any pending cell edit in all four tables, whichever table was transferred.
         ProductsBindingSource.EndEdit()
