@@ -460,16 +460,16 @@ Partial Public Class FormMain
         End If
 
         ProductsBindingSource.Position = indexProducts
-        DataGridProducts.CurrentRow.Selected = True
+        If DataGridProducts.CurrentRow IsNot Nothing Then DataGridProducts.CurrentRow.Selected = True
 
         CustomersBindingSource.Position = indexCustomers
-        DataGridCustomers.CurrentRow.Selected = True
+        If DataGridCustomers.CurrentRow IsNot Nothing Then DataGridCustomers.CurrentRow.Selected = True
 
         CategoriesBindingSource.Position = indexCategories
-        DataGridCategories.CurrentRow.Selected = True
+        If DataGridCategories.CurrentRow IsNot Nothing Then DataGridCategories.CurrentRow.Selected = True
 
         FreetextBindingSource.Position = indexFreetext
-        DataGridFreetext.CurrentRow.Selected = True
+        If DataGridFreetext.CurrentRow IsNot Nothing Then DataGridFreetext.CurrentRow.Selected = True
     End Sub
 
     ''' <summary>

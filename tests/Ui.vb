@@ -22,6 +22,11 @@ Public Module Ui
                                         Next
                                     End Sub)
                 worker.IsBackground = True
+                work.Add(Sub()
+                             Dim watch As New System.Windows.Forms.Timer With {.Interval = 50}
+                             AddHandler watch.Tick, AddressOf AnswerMessageBoxes
+                             watch.Start()
+                         End Sub)
                 worker.SetApartmentState(ApartmentState.STA)
                 worker.Start()
             End If
@@ -31,7 +36,10 @@ Public Module Ui
         work.Add(Sub()
                      Try
                          answers.Clear()
+                         Messages.Clear()
+                         unexpected = Nothing
                          body()
+                         If unexpected IsNot Nothing Then Throw New Exception("Unexpected message: " & unexpected)
                      Catch ex As Exception
                          failure = ex
                      Finally
@@ -84,27 +92,55 @@ Public Module Ui
     End Function
 
     ''' <summary>
-    ''' The next message boxes are answered with these results, in order, and their texts are kept
-    ''' in Messages.
+    ''' The next message boxes are answered with these results, in order. A message box that no
+    ''' answer awaits is closed too, and fails the test.
     ''' </summary>
     Public Sub Answer(ParamArray results() As MsgBoxResult)
         For Each r As MsgBoxResult In results
             answers.Enqueue(r)
         Next
-        Dim t As New System.Windows.Forms.Timer With {.Interval = 20}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                       Messages.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)) & " " & f.Text)
-                                       f.DialogResult = CType(answers.Dequeue(), DialogResult)
-                                       If answers.Count = 0 Then t.Stop()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
     End Sub
 
+    Private Sub AnswerMessageBoxes()
+        For Each f As Form In Application.OpenForms
+            If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                Dim text As String = String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                Messages.Add(text)
+                If answers.Count > 0 Then
+                    f.DialogResult = CType(answers.Dequeue(), DialogResult)
+                Else
+                    unexpected = text
+                    f.DialogResult = DialogResult.Cancel
+                End If
+                Exit For
+            End If
+        Next
+    End Sub
+
+    Private unexpected As String
+
     Public Messages As New List(Of String)
+
+    ''' <summary>When a window of type T opens, acts on it as a user would (the action closes it).</summary>
+    Public Sub OnDialog(Of T As Form)(ByVal action As Action(Of T))
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 20}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms
+                                       If TypeOf f Is T AndAlso f.Visible Then
+                                           timer.Stop()
+                                           action(DirectCast(f, T))
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>The folder of the repository.</summary>
+    Public ReadOnly Property Root As String
+        Get
+            Return IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Ui).Assembly.Location), "..", "..", "..", ".."))
+        End Get
+    End Property
 
 End Module

@@ -1,0 +1,108 @@
+Public Class DeviceTests
+
+    Friend Shared Function Found(ByVal f As PC_ARC.FormMain) As Boolean
+        Return Ui.Pump(Function() f.LblConnectionStatus.Text = "Periferica connessa...", 20000)
+    End Function
+
+    <Fact>
+    Public Sub FindsTheScaleOverTheNetwork()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Scale.Choose(f, False)
+                   Assert.True(Found(f))
+                   ' The stand-in weighs with 2 decimals.
+                   Assert.Equal("N2", f.ColumnProductTare.DefaultCellStyle.Format)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FindsTheScaleOverTheSerialLine()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Scale.Choose(f, True)
+                   Assert.True(Found(f))
+               End Sub)
+    End Sub
+
+    ''' <summary>Makes row (0-based) of a table the only selected one, and that table current.</summary>
+    Friend Shared Sub SelectRow(ByVal f As PC_ARC.FormMain, ByVal table As Integer, ByVal row As Integer)
+        Ui.Call(f, "SelectTable", table)
+        Dim grid As DataGridView = {f.DataGridProducts, f.DataGridCustomers, f.DataGridCategories, f.DataGridFreetext}(table)
+        grid.ClearSelection()
+        grid.CurrentCell = grid(1, row)
+        grid.ClearSelection()
+        grid.Rows(row).Selected = True
+    End Sub
+
+    ''' <summary>Tools > Trasmetti (or Importa) > the current record, as from the menu.</summary>
+    Friend Shared Sub Menu(ByVal parent As ToolStripMenuItem, ByVal item As ToolStripMenuItem)
+        ' After a transfer the menus wait for the next identification of the device.
+        Assert.True(Ui.Pump(Function() CInt(Ui.Get(Ui.Main, "status")) = 2, 20000), "status " & Ui.Get(Ui.Main, "status").ToString & " " & item.Text & " " & Ui.Main.LblConnectionStatus.Text & Ui.Get(Ui.Main, "DataTransfer").ToString)
+        parent.ShowDropDown()
+        item.PerformClick()
+        parent.HideDropDown()
+    End Sub
+
+    Friend Shared Function Row(ByVal source As BindingSource, ByVal index As Integer) As DataRowView
+        Return CType(source(index), DataRowView)
+    End Function
+
+    <Fact>
+    Public Sub TransmitsAProductWithItsDescriptionsACustomerACategoryAndAFreeText()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Scale.Choose(f, False)
+                   Ui.Call(f, "NewFileArc", ".odcl")
+                   Assert.True(Found(f))
+                   Ui.Set(f, "descriptionsEnabled", True)
+                   Row(f.ProductsBindingSource, 0)("Code") = "P1"
+                   Row(f.ProductsBindingSource, 0)("Name") = "Mele"
+                   Row(f.ProductsBindingSource, 0)("Price") = 2.5D
+                   Row(f.ProductsBindingSource, 0)("Descriptions") = "riga uno" & vbLf & "riga due"
+                   Row(f.CustomersBindingSource, 0)("Name") = "Rossi"
+                   Row(f.CategoriesBindingSource, 0)("Name") = "Frutta"
+                   Row(f.FreetextBindingSource, 0)("Head") = "Saldi"
+                   For table As Integer = 0 To 3
+                       SelectRow(f, table, 0)
+                       Menu(f.WriteMenuStrip, f.WriteRecordMenuStrip)
+                   Next
+                   Dim memory = Scale.Records()
+                   Assert.StartsWith("P1" & vbTab & "Mele" & vbTab, memory("A001"))
+                   Assert.Equal("riga uno", memory("D001T01"))
+                   Assert.Equal("riga due", memory("D001T02"))
+                   Assert.Equal("", memory("D001T12"))
+                   Assert.StartsWith(vbTab & "Rossi" & vbTab, memory("C001"))
+                   Assert.Equal("Frutta" & vbTab, memory("G001"))
+                   Assert.Equal("Saldi" & vbTab & vbTab, memory("T001"))
+                   Assert.False(CBool(Ui.Get(f, "DataTransfer")))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ImportsSelectedRecordsWithTheirDescriptions()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Scale.Choose(f, False)
+                   Ui.Call(f, "NewFileArc", ".odcl")
+                   Assert.True(Found(f))
+                   Ui.Set(f, "descriptionsEnabled", True)
+                   IO.File.AppendAllLines(Scale.Memory, {
+                       "A002" & vbTab & "P2" & vbTab & "Pere" & vbTab & "  0.015" & vbTab & "     3.20" & vbTab & "   7" & vbTab & "C" & vbTab & "  0.500" & vbTab & "000042" & vbTab & "3" & vbTab & "002" & vbTab & "001" & vbTab,
+                       "D002T01" & vbTab & "Origine: Italia",
+                       "C002" & vbTab & "C2" & vbTab & "Bianchi" & vbTab & "Via Po 1" & vbTab & "Torino" & vbTab & "IT01" & vbTab,
+                       "G002" & vbTab & "Verdura" & vbTab,
+                       "T002" & vbTab & "Orario" & vbTab & "8-13" & vbTab})
+                   For table As Integer = 0 To 3
+                       SelectRow(f, table, 1)
+                       Menu(f.ReadMenuStrip, f.ReadRecordMenuStrip)
+                   Next
+                   Dim p = Row(f.ProductsBindingSource, 1)
+                   Assert.Equal({"P2", "Pere", "0,015", "3,2", "7", "Corpo", "0,5", "42", "3", "2", "1", "Origine: Italia"},
+                                {p("Code"), p("Name"), p("Tare"), p("Price"), p("Expiry"), p("PerUnit"), p("UnitWeight"), p("Ean"), p("PrintFormat"), p("CategoryId"), p("CustomerId"), p("Descriptions")}.Select(Function(v) v.ToString()).ToArray())
+                   Assert.Equal("Torino", Row(f.CustomersBindingSource, 1)("City"))
+                   Assert.Equal("Verdura", Row(f.CategoriesBindingSource, 1)("Name"))
+                   Assert.Equal("8-13", Row(f.FreetextBindingSource, 1)("Text"))
+               End Sub)
+    End Sub
+
+End Class
