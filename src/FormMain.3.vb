@@ -85,7 +85,7 @@ Partial Public Class FormMain
                 CType(grid.EditingControl, DataGridViewTextBoxEditingControl).Cut()
             Else
                 ' Select rows by all cells selected
-                Dim selCount As Integer = grid.GetCellCount(DataGridViewElementStates.Selected)
+                Dim selCount As Integer = grid.SelectedCells.Count
                 If selCount > 0 Then
                     Me.Cursor = Cursors.WaitCursor
 
@@ -106,7 +106,7 @@ Partial Public Class FormMain
 
                     ' Get selected rows
                     Dim selectedRows As New List(Of Integer)
-                    For i As Integer = 0 To grid.GetCellCount(DataGridViewElementStates.Selected) - 1
+                    For i As Integer = 0 To grid.SelectedCells.Count - 1
                         Dim r As Integer = grid.SelectedCells(i).RowIndex
                         If Not selectedRows.Contains(r) Then
                             selectedRows.Add(r)
@@ -207,7 +207,7 @@ Partial Public Class FormMain
                 CType(grid.EditingControl, DataGridViewTextBoxEditingControl).Copy()
             Else
                 ' Select rows by all cells selected
-                If grid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
+                If grid.SelectedCells.Count > 0 Then
                     Me.Cursor = Cursors.WaitCursor
 
                     ' Get header
@@ -223,7 +223,7 @@ Partial Public Class FormMain
 
                     ' Get selected rows
                     Dim selectedRows As New List(Of Integer)
-                    For i As Integer = 0 To grid.GetCellCount(DataGridViewElementStates.Selected) - 1
+                    For i As Integer = 0 To grid.SelectedCells.Count - 1
                         Dim r As Integer = grid.SelectedCells(i).RowIndex
                         If Not selectedRows.Contains(r) Then
                             selectedRows.Add(r)
@@ -281,7 +281,7 @@ Partial Public Class FormMain
                 CType(grid.EditingControl, DataGridViewTextBoxEditingControl).Paste()
             Else
                 ' Select rows by all cells selected
-                If grid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
+                If grid.SelectedCells.Count > 0 Then
                     Me.Cursor = Cursors.WaitCursor
 
                     Dim selText As String = Clipboard.GetText(TextDataFormat.Text)
@@ -307,7 +307,7 @@ Partial Public Class FormMain
                         If selTextHeader = arr(0) Then
                             ' Get selected rows
                             Dim selectedRows As New List(Of Integer)
-                            For i As Integer = 0 To grid.GetCellCount(DataGridViewElementStates.Selected) - 1
+                            For i As Integer = 0 To grid.SelectedCells.Count - 1
                                 Dim r As Integer = grid.SelectedCells(i).RowIndex
                                 If Not selectedRows.Contains(r) Then
                                     selectedRows.Add(r)

@@ -3,10 +3,17 @@
 ''' pseudo-terminal Pty, with Memory as the scale's memory.
 ''' </summary>
 Public Module Scale
-    Public ReadOnly Port As Integer = 26101
+    Public ReadOnly Port As Integer = FreePort()
     Public ReadOnly Memory As String = IO.Path.Combine(IO.Path.GetTempPath(), "scale-memory-" & Process.GetCurrentProcess().Id & ".txt")
     Public ReadOnly Pty As String = IO.Path.Combine(IO.Path.GetTempPath(), "scale-tty-" & Process.GetCurrentProcess().Id)
     Private standIn As Process
+
+    Private Function FreePort() As Integer
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        FreePort = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
+        listener.Stop()
+    End Function
 
     Public Sub Start()
         If standIn IsNot Nothing Then Exit Sub

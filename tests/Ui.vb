@@ -104,7 +104,7 @@ Public Module Ui
     Private Sub AnswerMessageBoxes()
         For Each f As Form In Application.OpenForms
             If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                Dim text As String = String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text))
+                Dim text As String = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
                 Messages.Add(text)
                 If answers.Count > 0 Then
                     f.DialogResult = CType(answers.Dequeue(), DialogResult)
