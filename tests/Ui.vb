@@ -122,11 +122,11 @@ Public Module Ui
     Public Messages As New List(Of String)
 
     ''' <summary>When a window of type T opens, acts on it as a user would (the action closes it).</summary>
-    Public Sub OnDialog(Of T As Form)(ByVal action As Action(Of T))
+    Public Sub OnDialog(Of T As Form)(ByVal action As Action(Of T), Optional ByVal typeName As String = Nothing)
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 20}
         AddHandler timer.Tick, Sub()
                                    For Each f As Form In Application.OpenForms
-                                       If TypeOf f Is T AndAlso f.Visible Then
+                                       If TypeOf f Is T AndAlso f.Visible AndAlso (typeName Is Nothing OrElse f.GetType().Name = typeName) Then
                                            timer.Stop()
                                            action(DirectCast(f, T))
                                            Exit For
