@@ -417,7 +417,7 @@ Partial Public Class FormMain
 
             Select Case currentTable
                 Case 0
-                    If DataGridProducts.CurrentRow.Index >= 0 Then
+                    If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
                         ReadRecordToolStrip.Enabled = True
@@ -446,7 +446,7 @@ Partial Public Class FormMain
                         ReadRecordMenuStrip.Enabled = False
                     End If
                 Case 1
-                    If DataGridCustomers.CurrentRow.Index >= 0 Then
+                    If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
                         ReadRecordToolStrip.Enabled = True
@@ -473,7 +473,7 @@ Partial Public Class FormMain
                         ReadRecordMenuStrip.Enabled = False
                     End If
                 Case 2
-                    If DataGridCategories.CurrentRow.Index >= 0 Then
+                    If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
                         ReadRecordToolStrip.Enabled = True
@@ -500,7 +500,7 @@ Partial Public Class FormMain
                         ReadRecordMenuStrip.Enabled = False
                     End If
                 Case Else
-                    If DataGridFreetext.CurrentRow.Index >= 0 Then
+                    If DataGridFreetext.CurrentRow IsNot Nothing AndAlso DataGridFreetext.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
                         ReadRecordToolStrip.Enabled = True
@@ -566,7 +566,7 @@ Partial Public Class FormMain
             Case 0
                 ' The same rule as the menu bar: the context entries need a current row and a
                 ' status above 0.
-                If DataGridProducts.CurrentRow.Index >= 0 And status > 0 Then
+                If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 And status > 0 Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridProducts.SelectedRows.Count <= 1) Then
@@ -583,7 +583,7 @@ Partial Public Class FormMain
                     ReadRecordContextMenu.Enabled = False
                 End If
             Case 1
-                If DataGridCustomers.CurrentRow.Index >= 0 And status > 0 Then
+                If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 And status > 0 Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridCustomers.SelectedRows.Count <= 1) Then
@@ -601,7 +601,7 @@ Partial Public Class FormMain
                 End If
 
             Case 2
-                If DataGridCategories.CurrentRow.Index >= 0 And status > 0 Then
+                If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 And status > 0 Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridCategories.SelectedRows.Count <= 1) Then
@@ -618,7 +618,7 @@ Partial Public Class FormMain
                     ReadRecordContextMenu.Enabled = False
                 End If
             Case Else
-                If DataGridFreetext.CurrentRow.Index >= 0 And status > 0 Then
+                If DataGridFreetext.CurrentRow IsNot Nothing AndAlso DataGridFreetext.CurrentRow.Index >= 0 And status > 0 Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridFreetext.SelectedRows.Count <= 1) Then
@@ -645,31 +645,31 @@ Partial Public Class FormMain
 
     Private Sub WriteProductsToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteProductsToolStrip.Click, WriteProductsMenuStrip.Click
         SelectTable(0)
-        DataGridProducts.SelectAll()
+        SelectAllRows(DataGridProducts)
         WriteRecords(0)
     End Sub
 
     Private Sub WriteCustomersToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteCustomersToolStrip.Click, WriteCustomersMenuStrip.Click
         SelectTable(1)
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         WriteRecords(1)
     End Sub
 
     Private Sub WriteCategoriesToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteCategoriesToolStrip.Click, WriteCategoriesMenuStrip.Click
         SelectTable(2)
-        DataGridCategories.SelectAll()
+        SelectAllRows(DataGridCategories)
         WriteRecords(2)
     End Sub
 
     Private Sub WriteFreetextToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteFreetextToolStrip.Click, WriteFreetextMenuStrip.Click
         SelectTable(3)
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         WriteRecords(3)
     End Sub
 
     Private Sub WriteAllToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteAllToolStrip.Click, WriteAllMenuStrip.Click
         SelectTable(0)
-        DataGridProducts.SelectAll()
+        SelectAllRows(DataGridProducts)
         WriteRecords(0)
         ' Keeps pumping messages until this table's transfer finishes and the status is no longer
         ' 0, so the next table does not start while one is in progress.
@@ -677,7 +677,7 @@ Partial Public Class FormMain
             My.Application.DoEvents()
         End While
         SelectTable(1)
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         WriteRecords(1)
         While DataTransfer Or (status = 0)
             My.Application.DoEvents()
@@ -685,14 +685,14 @@ Partial Public Class FormMain
         ' Categories are sent only for LA688_EXT files.
         If fileExt = LA688_EXT Then
             SelectTable(2)
-            DataGridCategories.SelectAll()
+            SelectAllRows(DataGridCategories)
             WriteRecords(2)
             While DataTransfer Or (status = 0)
                 My.Application.DoEvents()
             End While
         End If
         SelectTable(3)
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         ' The last table is started but not awaited, so this handler returns while free texts are
         ' still being sent.
         WriteRecords(3)
@@ -745,7 +745,7 @@ Partial Public Class FormMain
         InitializeList(0)
         SelectTable(0)
         ' A table-wide read selects every row, so each one is requested in turn.
-        DataGridProducts.SelectAll()
+        SelectAllRows(DataGridProducts)
         GetRecords(0)
     End Sub
 
@@ -755,7 +755,7 @@ Partial Public Class FormMain
         End If
         InitializeList(1)
         SelectTable(1)
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         GetRecords(1)
     End Sub
 
@@ -765,7 +765,7 @@ Partial Public Class FormMain
         End If
         InitializeList(2)
         SelectTable(2)
-        DataGridCategories.SelectAll()
+        SelectAllRows(DataGridCategories)
         GetRecords(2)
     End Sub
 
@@ -775,7 +775,7 @@ Partial Public Class FormMain
         End If
         InitializeList(3)
         SelectTable(3)
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         GetRecords(3)
     End Sub
 

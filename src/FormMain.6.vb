@@ -20,7 +20,7 @@ Partial Public Class FormMain
         'Read Products
         InitializeList(0)
         SelectTable(0)
-        DataGridProducts.SelectAll()
+        SelectAllRows(DataGridProducts)
         GetRecords(0)
 
         ' Pumps UI messages until the transfer flag is cleared and status has left NULL. The loop
@@ -34,7 +34,7 @@ Partial Public Class FormMain
         'Read Users
         InitializeList(1)
         SelectTable(1)
-        DataGridCustomers.SelectAll()
+        SelectAllRows(DataGridCustomers)
         GetRecords(1)
 
         While DataTransfer Or status = DISCONNECTED
@@ -46,7 +46,7 @@ Partial Public Class FormMain
             Thread.Sleep(500)
             InitializeList(2)
             SelectTable(2)
-            DataGridCategories.SelectAll()
+            SelectAllRows(DataGridCategories)
             GetRecords(2)
 
             While DataTransfer Or status = DISCONNECTED
@@ -58,7 +58,7 @@ Partial Public Class FormMain
         Thread.Sleep(500)
         InitializeList(3)
         SelectTable(3)
-        DataGridFreetext.SelectAll()
+        SelectAllRows(DataGridFreetext)
         ' Unlike the earlier tables, no wait loop follows this last read.
         GetRecords(3)
     End Sub

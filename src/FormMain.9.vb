@@ -19,6 +19,17 @@ Partial Public Class FormMain
     ''' </summary>
     Private Delegate Sub ReceivingDelegate(ByVal data As String)
 
+    ''' <summary>
+    ''' Selects every row of a grid for a whole-table transfer, which sends or requests the selected
+    ''' rows. Mono's DataGridView.SelectAll selects only the cells when rows are selected by their
+    ''' header, and leaves the rows unselected.
+    ''' </summary>
+    Private Sub SelectAllRows(ByVal grid As DataGridView)
+        For Each row As DataGridViewRow In grid.Rows
+            row.Selected = True
+        Next
+    End Sub
+
 
 #End Region
 

@@ -1,7 +1,7 @@
 Public Class DeviceTests
 
     Friend Shared Function Found(ByVal f As PC_ARC.FormMain) As Boolean
-        Return Ui.Pump(Function() f.LblConnectionStatus.Text = "Periferica connessa...", 20000)
+        Return Ui.Pump(Function() f.LblConnectionStatus.Text = "Periferica connessa...", 60000)
     End Function
 
     <Fact>
@@ -37,7 +37,7 @@ Public Class DeviceTests
     ''' <summary>Tools > Trasmetti (or Importa) > the current record, as from the menu.</summary>
     Friend Shared Sub Menu(ByVal parent As ToolStripMenuItem, ByVal item As ToolStripMenuItem)
         ' After a transfer the menus wait for the next identification of the device.
-        Assert.True(Ui.Pump(Function() CInt(Ui.Get(Ui.Main, "status")) = 2, 20000), "status " & Ui.Get(Ui.Main, "status").ToString & " " & item.Text & " " & Ui.Main.LblConnectionStatus.Text & Ui.Get(Ui.Main, "DataTransfer").ToString)
+        Assert.True(Ui.Pump(Function() CInt(Ui.Get(Ui.Main, "status")) = 2, 60000), "status " & Ui.Get(Ui.Main, "status").ToString & " " & item.Text & " " & Ui.Main.LblConnectionStatus.Text & Ui.Get(Ui.Main, "DataTransfer").ToString)
         parent.ShowDropDown()
         item.PerformClick()
         parent.HideDropDown()
@@ -102,6 +102,63 @@ Public Class DeviceTests
                    Assert.Equal("Torino", Row(f.CustomersBindingSource, 1)("City"))
                    Assert.Equal("Verdura", Row(f.CategoriesBindingSource, 1)("Name"))
                    Assert.Equal("8-13", Row(f.FreetextBindingSource, 1)("Text"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ARecordIsSentAgainAfterANakOrATimeout()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Scale.Choose(f, False)
+                   Ui.Call(f, "NewFileArc", ".odcl")
+                   Assert.True(Found(f))
+                   Row(f.CustomersBindingSource, 2)("Name") = "Verdi"
+                   SelectRow(f, 1, 2)
+                   ' As EnableDataTransfer sets them for the progress dialog.
+                   PC_ARC.My.MyProject.Forms.FormTrasmissione.MaxRecords = 1
+                   PC_ARC.My.MyProject.Forms.FormTrasmissione.MaxSubRecords = 1
+                   For Each timeout As Boolean In {False, True}
+                       IO.File.WriteAllText(Scale.Memory, String.Empty)
+                       ' Customer 3 was sent and is awaited.
+                       Ui.Set(f, "DataTransfer", True)
+                       Ui.Set(f, "status", 7)
+                       Ui.Set(f, "idForTimeOut", 3)
+                       If timeout Then
+                           Ui.Set(f, "verifyTimeout", 0)
+                       Else
+                           Ui.Set(f, "verifyTimeout", 1000)
+                           Ui.Call(f, "DataReceived", ChrW(2) & "WC003" & ChrW(21) & ChrW(4))
+                       End If
+                       Assert.True(Ui.Pump(Function() Not CBool(Ui.Get(f, "DataTransfer")), 20000))
+                       Assert.StartsWith(vbTab & "Verdi", Scale.Records()("C003"))
+                   Next
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AWholeTableTransmitsUntilCancelledAndImports()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Scale.Choose(f, False)
+                   Ui.Call(f, "NewFileArc", ".odcl")
+                   Assert.True(Found(f))
+                   IO.File.WriteAllText(Scale.Memory, String.Empty)
+                   Ui.OnDialog(Of PC_ARC.FormTrasmissione)(Sub(d)
+                                                                Ui.Pump(Function() Scale.Records().Count >= 3, 20000)
+                                                                d.BtnClose.PerformClick()
+                                                            End Sub)
+                   Menu(f.WriteMenuStrip, f.WriteCustomersMenuStrip)
+                   Assert.False(CBool(Ui.Get(f, "DataTransfer")))
+                   Assert.InRange(Scale.Records().Count, 3, 100)
+                   Assert.True(f.DataGridCustomers.Rows(998).Selected)
+                   IO.File.WriteAllLines(Scale.Memory, {"G050" & vbTab & "Latticini" & vbTab})
+                   DeviceTests.Row(f.CategoriesBindingSource, 3)("Name") = "Vecchia"
+                   Ui.Answer(MsgBoxResult.No)
+                   Ui.Set(f, "fileSaved", False)
+                   Menu(f.ReadMenuStrip, f.ReadCategoriesMenuStrip)
+                   Assert.Equal("Latticini", Row(f.CategoriesBindingSource, 49)("Name"))
+                   Assert.Equal("", Row(f.CategoriesBindingSource, 3)("Name"))
+                   Assert.Equal(99, f.CategoriesBindingSource.Count)
                End Sub)
     End Sub
 

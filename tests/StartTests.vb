@@ -1,11 +1,14 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub StartsWithANewArchive()
+    Public Sub WithNoLastArchiveStartsWithANewOne()
         Ui.Run(Sub()
-                   Dim f = Ui.Main
+                   PC_ARC.My.Settings.FileName = "mai salvato"
+                   Dim f As New PC_ARC.FormMain()
+                   f.Show()
                    Assert.Contains("Nuovo archivio", f.Text)
                    Assert.Equal(999, f.ProductsBindingSource.Count)
+                   f.Hide()
                End Sub)
     End Sub
 

@@ -29,6 +29,18 @@ Public Module Ui
                          End Sub)
                 worker.SetApartmentState(ApartmentState.STA)
                 worker.Start()
+                ' The windows are closed on their thread before the process ends, so that nothing
+                ' lays them out while the run-time finalizes their images.
+                AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                    Dim closed As New ManualResetEvent(False)
+                                                                    work.Add(Sub()
+                                                                                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                                                     f.Dispose()
+                                                                                 Next
+                                                                                 closed.Set()
+                                                                             End Sub)
+                                                                    closed.WaitOne(10000)
+                                                                End Sub
             End If
         End SyncLock
         Dim failure As Exception = Nothing
