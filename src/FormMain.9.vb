@@ -30,6 +30,15 @@ Partial Public Class FormMain
         Next
     End Sub
 
+    ''' <summary>
+    ''' A value written into a cell leaves the archive unsaved. SaveManagement looks at
+    ''' IsCurrentRowDirty, which under Mono is only true while the cell is being typed in, so an edit
+    ''' would leave Save disabled and the archive closed without asking.
+    ''' </summary>
+    Private Sub DataGrid_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridProducts.CellValueChanged, DataGridCustomers.CellValueChanged, DataGridCategories.CellValueChanged, DataGridFreetext.CellValueChanged
+        fileSaved = False
+    End Sub
+
 
 #End Region
 

@@ -44,9 +44,10 @@ Public Class ArchiveTests
                    f.SaveFileDialog.FileName = file
                    Ui.Call(f, "SaveFileDialog_FileOk", f.SaveFileDialog, New CancelEventArgs())
                    Assert.Contains("prova", f.Text)
-                   SetCell(f.ProductsBindingSource, 4, "Name", "Mele rosse")
-                   Ui.Set(f, "fileSaved", False)
-                   Ui.Pump(Function() f.SaveMenuStrip.Enabled, 2000)
+                   ' A typed edit enables Save.
+                   Assert.True(Ui.Pump(Function() Not f.SaveMenuStrip.Enabled, 2000))
+                   EditTests.Type(f.DataGridProducts, f.ColumnProductName.Index, 4, "Mele rosse")
+                   Assert.True(Ui.Pump(Function() f.SaveMenuStrip.Enabled, 2000))
                    f.SaveMenuStrip.PerformClick()
                    Assert.Contains("Mele rosse", IO.File.ReadAllText(file))
                    Dim trash As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".local/share/Trash")
