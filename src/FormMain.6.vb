@@ -455,6 +455,9 @@ Partial Public Class FormMain
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
             End Try
+            ' Mono's preview leaves its own print controller on the document, which would keep the
+            ' next Print from reaching the printer.
+            printer.PrintController = New StandardPrintController()
         End If
     End Sub
 

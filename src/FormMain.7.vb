@@ -27,8 +27,11 @@ Partial Public Class FormMain
 
         columnXPositions(0) = left
 
-        e.Graphics.DrawString("Ixdezo PC ARC  -  " & PrintFreetext.DocumentName & "  del " & Now.ToShortDateString, _printFontHeader, Brushes.Black, left, currentYPosition)
-        currentYPosition = currentYPosition + _printFontHeader.GetHeight(e.Graphics) + cellMargin * 10
+        ' The title is drawn only on the first page.
+        If countPrintingRecord = 0 Then
+            e.Graphics.DrawString("Ixdezo PC ARC  -  " & PrintFreetext.DocumentName & "  del " & Now.ToShortDateString, _printFontHeader, Brushes.Black, left, currentYPosition)
+            currentYPosition = currentYPosition + _printFontHeader.GetHeight(e.Graphics) + cellMargin * 10
+        End If
 
         For cell As Integer = 0 To DataGridFreetext.ColumnCount - 1
             e.Graphics.DrawString(DataGridFreetext.Columns(cell).HeaderText, _printFontTitle, Brushes.Black, columnXPositions(cell), currentYPosition)
@@ -45,18 +48,25 @@ Partial Public Class FormMain
         e.Graphics.DrawLine(Pens.Black, CSng(left), currentYPosition, CSng(left + marginWidth), currentYPosition)
         currentYPosition = currentYPosition + cellMargin
 
-        For row As Integer = 0 To DataGridFreetext.RowCount - 1
-            For cell As Integer = 0 To DataGridFreetext.ColumnCount - 1
-                e.Graphics.DrawString(DataGridFreetext.Item(cell, row).Value.ToString, _printFontNext, Brushes.Black, columnXPositions(cell), currentYPosition)
-            Next
+        For row As Integer = countPrintingRecord To DataGridFreetext.RowCount - 1
+            ' A row that would pass the bottom margin starts the next page.
+            If currentYPosition + _printFontNext.GetHeight(e.Graphics) + cellMargin > e.MarginBounds.Bottom Then
+                countPrintingRecord = row
+                e.HasMorePages = True
+                Exit Sub
+            End If
+            ' Only the rows with a head or a text are printed.
+            If DataGridFreetext.Item(1, row).Value.ToString <> String.Empty Or DataGridFreetext.Item(2, row).Value.ToString <> String.Empty Then
+                For cell As Integer = 0 To DataGridFreetext.ColumnCount - 1
+                    e.Graphics.DrawString(DataGridFreetext.Item(cell, row).Value.ToString, _printFontNext, Brushes.Black, columnXPositions(cell), currentYPosition)
+                Next
 
-            currentYPosition = currentYPosition + _printFontNext.GetHeight(e.Graphics) + cellMargin - Pens.Black.Width
-            e.Graphics.DrawLine(Pens.Black, CSng(left), currentYPosition, CSng(left + marginWidth), currentYPosition)
-            currentYPosition = currentYPosition + cellMargin
+                currentYPosition = currentYPosition + _printFontNext.GetHeight(e.Graphics) + cellMargin - Pens.Black.Width
+                e.Graphics.DrawLine(Pens.Black, CSng(left), currentYPosition, CSng(left + marginWidth), currentYPosition)
+                currentYPosition = currentYPosition + cellMargin
+            End If
         Next
 
-        ' HasMorePages is never set, so printing ends after this page and every row goes onto one
-        ' page.
         countPrintingRecord = 0
     End Sub
 

@@ -27,6 +27,20 @@ Public Class PrintTests
     End Sub
 
     <Fact>
+    Public Sub FreeTextsPrintTheirFilledRowsOverAsManyPagesAsTheyTake()
+        Ui.Run(Sub()
+                   Dim f = Ui.Main
+                   Ui.Call(f, "NewFileArc", ".odcl")
+                   DeviceTests.Row(f.FreetextBindingSource, 5)("Head") = "Saldi"
+                   Assert.Equal(1, Pages(f.PrintFreetext))
+                   For r As Integer = 0 To 98
+                       DeviceTests.Row(f.FreetextBindingSource, r)("Text") = "Testo " & r
+                   Next
+                   Assert.InRange(Pages(f.PrintFreetext), 2, 10)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub PreviewShowsTheCurrentTable()
         Ui.Run(Sub()
                    Dim f = Ui.Main
@@ -42,6 +56,8 @@ Public Class PrintTests
                    f.PrintPreviewMenuStrip.PerformClick()
                    Assert.Same(f.PrintCustomers, shown)
                    Assert.Equal(0, Ui.Messages.Count)
+                   ' Printing after the preview goes to the printer again.
+                   Assert.IsType(Of StandardPrintController)(f.PrintCustomers.PrintController)
                End Sub)
     End Sub
 
