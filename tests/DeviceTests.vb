@@ -24,6 +24,15 @@ Public Class DeviceTests
                End Sub)
     End Sub
 
+    ''' <summary>The main window with a new archive, the device found over the line chosen.</summary>
+    Friend Shared Function Ready(ByVal serial As Boolean) As PC_ARC.FormMain
+        Dim f = Ui.Main
+        Scale.Choose(f, serial)
+        Ui.Call(f, "NewFileArc", ".odcl")
+        Assert.True(Found(f))
+        Return f
+    End Function
+
     ''' <summary>Makes row (0-based) of a table the only selected one, and that table current.</summary>
     Friend Shared Sub SelectRow(ByVal f As PC_ARC.FormMain, ByVal table As Integer, ByVal row As Integer)
         Ui.Call(f, "SelectTable", table)
@@ -50,10 +59,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub TransmitsAProductWithItsDescriptionsACustomerACategoryAndAFreeText()
         Ui.Run(Sub()
-                   Dim f = Ui.Main
-                   Scale.Choose(f, False)
-                   Ui.Call(f, "NewFileArc", ".odcl")
-                   Assert.True(Found(f))
+                   Dim f = Ready(False)
                    Ui.Set(f, "descriptionsEnabled", True)
                    Row(f.ProductsBindingSource, 0)("Code") = "P1"
                    Row(f.ProductsBindingSource, 0)("Name") = "Mele"
@@ -79,12 +85,9 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
-    Public Sub ImportsSelectedRecordsWithTheirDescriptions()
+    Public Sub ImportsSelectedRecordsWithTheirDescriptionsOverTheSerialLine()
         Ui.Run(Sub()
-                   Dim f = Ui.Main
-                   Scale.Choose(f, False)
-                   Ui.Call(f, "NewFileArc", ".odcl")
-                   Assert.True(Found(f))
+                   Dim f = Ready(True)
                    Ui.Set(f, "descriptionsEnabled", True)
                    IO.File.AppendAllLines(Scale.Memory, {
                        "A002" & vbTab & "P2" & vbTab & "Pere" & vbTab & "  0.015" & vbTab & "     3.20" & vbTab & "   7" & vbTab & "C" & vbTab & "  0.500" & vbTab & "000042" & vbTab & "3" & vbTab & "002" & vbTab & "001" & vbTab,
@@ -108,10 +111,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub ARecordIsSentAgainAfterANakOrATimeout()
         Ui.Run(Sub()
-                   Dim f = Ui.Main
-                   Scale.Choose(f, False)
-                   Ui.Call(f, "NewFileArc", ".odcl")
-                   Assert.True(Found(f))
+                   Dim f = Ready(False)
                    Row(f.CustomersBindingSource, 2)("Name") = "Verdi"
                    SelectRow(f, 1, 2)
                    ' As EnableDataTransfer sets them for the progress dialog.
@@ -138,10 +138,7 @@ Public Class DeviceTests
     <Fact>
     Public Sub AWholeTableTransmitsUntilCancelledAndImports()
         Ui.Run(Sub()
-                   Dim f = Ui.Main
-                   Scale.Choose(f, False)
-                   Ui.Call(f, "NewFileArc", ".odcl")
-                   Assert.True(Found(f))
+                   Dim f = Ready(False)
                    IO.File.WriteAllText(Scale.Memory, String.Empty)
                    Ui.OnDialog(Of PC_ARC.FormTrasmissione)(Sub(d)
                                                                 Ui.Pump(Function() Scale.Records().Count >= 3, 20000)
