@@ -23,7 +23,7 @@ Partial Public Class FormMain
         SelectAllRows(DataGridProducts)
         GetRecords(0)
 
-        ' Pumps UI messages until the transfer flag is cleared and status has left NULL. The loop
+        ' Pumps UI messages until the transfer flag is cleared and status has left DISCONNECTED. The loop
         ' ends only when both conditions are false.
         While DataTransfer Or status = DISCONNECTED
             My.Application.DoEvents()

@@ -3,11 +3,11 @@ Imports System.ComponentModel
 Public Class ArchiveTests
 
     Private Shared Function Cell(ByVal source As BindingSource, ByVal index As Integer, ByVal column As String) As Object
-        Return CType(source(index), DataRowView)(column)
+        Return DeviceTests.Row(source, index)(column)
     End Function
 
     Private Shared Sub SetCell(ByVal source As BindingSource, ByVal index As Integer, ByVal column As String, ByVal value As Object)
-        CType(source(index), DataRowView)(column) = value
+        DeviceTests.Row(source, index)(column) = value
         source.EndEdit()
     End Sub
 

@@ -46,7 +46,7 @@ Public Class DeviceTests
     ''' <summary>Tools > Trasmetti (or Importa) > the current record, as from the menu.</summary>
     Friend Shared Sub Menu(ByVal parent As ToolStripMenuItem, ByVal item As ToolStripMenuItem)
         ' After a transfer the menus wait for the next identification of the device.
-        Assert.True(Ui.Pump(Function() CInt(Ui.Get(Ui.Main, "status")) = 2, 60000), "status " & Ui.Get(Ui.Main, "status").ToString & " " & item.Text & " " & Ui.Main.LblConnectionStatus.Text & Ui.Get(Ui.Main, "DataTransfer").ToString)
+        Assert.True(Ui.Pump(Function() CInt(Ui.Get(Ui.Main, "status")) = 2, 60000), "device not found again before " & item.Text)
         parent.ShowDropDown()
         item.PerformClick()
         parent.HideDropDown()
