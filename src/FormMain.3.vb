@@ -145,7 +145,7 @@ Partial Public Class FormMain
                     Clipboard.SetText(selText)
                     For r As Integer = 0 To selCount - 1
                         ' Record id columns are never cleared. Numeric product columns reset to 0,
-                        ' the print format to "Std", and all other cells to an empty string.
+                        ' the type to "Peso", the print format to "Std", and all other cells to an empty string.
                         If Not grid.Columns(grid.SelectedCells(r).ColumnIndex).Name = "ColumnProductId" And Not grid.Columns(grid.SelectedCells(r).ColumnIndex).Name = "ColumnCustomerId" And Not grid.Columns(grid.SelectedCells(r).ColumnIndex).Name = "ColumnCategoryId" And Not grid.Columns(grid.SelectedCells(r).ColumnIndex).Name = "ColumnFreetextId" Then
                             Select Case grid.Columns(grid.SelectedCells(r).ColumnIndex).Name
                                 Case "ColumnProductTare"
@@ -154,8 +154,8 @@ Partial Public Class FormMain
                                     grid.SelectedCells(r).Value = 0
                                 Case "ColumnProductExpiry"
                                     grid.SelectedCells(r).Value = 0
-                                Case "ColumnProductMode"
-                                    grid.SelectedCells(r).Value = 0
+                                Case "ColumnProductPerUnit"
+                                    grid.SelectedCells(r).Value = "Peso"
                                 Case "ColumnProductUnitWeight"
                                     grid.SelectedCells(r).Value = 0
                                 Case "ColumnProductEan"

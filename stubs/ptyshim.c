@@ -2,7 +2,7 @@
  * TIOCMGET/TIOCMSET/TIOCMBIS/TIOCMBIC requests with which Mono's SerialPort sets DTR and RTS fail
  * on it with ENOTTY. Loaded with LD_PRELOAD, this library answers those four requests with
  * success when the real call fails that way (TIOCMGET giving no lines), so that SerialPort opens
- * the pseudo-terminal of stubs/serial-scale.sh. Built by that script with gcc. */
+ * the pseudo-terminal of stubs/scale.sh. Built by that script with gcc. */
 #define _GNU_SOURCE
 #include <dlfcn.h>
 #include <errno.h>

@@ -116,6 +116,7 @@ Public Class EditTests
                    Assert.Equal("", g(f.ColumnProductCode.Index, 6).Value)
                    Assert.Equal(0D, CDec(g(f.ColumnProductPrice.Index, 6).Value))
                    Assert.Equal("Std", g(f.ColumnProductPrintFormat.Index, 6).Value)
+                   Assert.Equal("Peso", g(f.ColumnProductPerUnit.Index, 6).Value)
                    f.SelectAllMenuStrip.PerformClick()
                    Assert.True(g(1, 998).Selected)
                End Sub)

@@ -8,7 +8,7 @@ gcc -shared -fPIC -o stubs/ptyshim.so stubs/ptyshim.c -ldl
 runner="${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net472"
 export HOME=$(mktemp -d) LANG=it_IT.UTF-8 MONO_IOMAP=all
 set +e
-xvfb-run -a -s "-screen 0 1280x1024x24" env LD_PRELOAD="$PWD/stubs/ptyshim.so" mono "$runner/xunit.console.exe" tests/bin/Debug/net48/PC_ARC.Tests.dll -noappdomain -xml "$HOME/results.xml"
+xvfb-run -a -s "-screen 0 1280x1024x24" env LD_PRELOAD="$PWD/stubs/ptyshim.so" mono "$runner/xunit.console.exe" tests/bin/Debug/net48/PC_ARC.Tests.dll -noappdomain -xml "$HOME/results.xml" "$@"
 code=$?
 set -e
 python3 - "$HOME/results.xml" <<'PY' || true
