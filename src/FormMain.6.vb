@@ -542,8 +542,7 @@ Partial Public Class FormMain
 
         ' The header line counts as one of the page's rows.
         countRowPerPage += 1
-        ' RowCount - 1 stops before the last grid row.
-        While countRowPerPage < maxRowPerPage And countPrintingRecord < DataGridProducts.RowCount - 1
+        While countRowPerPage < maxRowPerPage And countPrintingRecord < DataGridProducts.RowCount
             ' Rows with both column 1 and column 2 empty are skipped and take no space on the
             ' page. They still advance countPrintingRecord.
             If DataGridProducts(1, countPrintingRecord).Value.ToString() <> String.Empty Or _
@@ -674,8 +673,8 @@ Partial Public Class FormMain
             countPrintingRecord += 1
         End While
 
-        ' More pages are requested while rows remain before the last grid row.
-        If countPrintingRecord < DataGridProducts.RowCount - 1 Then
+        ' More pages are requested while rows remain.
+        If countPrintingRecord < DataGridProducts.RowCount Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -728,7 +727,7 @@ Partial Public Class FormMain
         currentY += spazio
 
         countRowPerPage += 1
-        While countRowPerPage < maxRowPerPage And countPrintingRecord < DataGridCustomers.RowCount - 1
+        While countRowPerPage < maxRowPerPage And countPrintingRecord < DataGridCustomers.RowCount
             ' A customer row is printed if column 1 or column 2 has text.
             If DataGridCustomers(1, countPrintingRecord).Value.ToString() <> String.Empty Or _
                     DataGridCustomers(2, countPrintingRecord).Value.ToString() <> String.Empty Then
@@ -746,7 +745,7 @@ Partial Public Class FormMain
             countPrintingRecord += 1
         End While
 
-        If countPrintingRecord < DataGridCustomers.RowCount - 1 Then
+        If countPrintingRecord < DataGridCustomers.RowCount Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False
@@ -795,7 +794,7 @@ Partial Public Class FormMain
         currentY += spazio
 
         countRowPerPage += 1
-        While countRowPerPage < maxRowPerPage And countPrintingRecord < DataGridCategories.RowCount - 1
+        While countRowPerPage < maxRowPerPage And countPrintingRecord < DataGridCategories.RowCount
             ' Only column 1 decides whether a category row is printed.
             If DataGridCategories(1, countPrintingRecord).Value.ToString() <> String.Empty Then
                 For col As Integer = 0 To DataGridCategories.ColumnCount - 1
@@ -811,7 +810,7 @@ Partial Public Class FormMain
             countPrintingRecord += 1
         End While
 
-        If countPrintingRecord < DataGridCategories.RowCount - 1 Then
+        If countPrintingRecord < DataGridCategories.RowCount Then
             e.HasMorePages = True
         Else
             e.HasMorePages = False

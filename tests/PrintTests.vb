@@ -2,11 +2,29 @@ Imports System.Drawing.Printing
 
 Public Class PrintTests
 
-    ''' <summary>Renders the table's document as the preview does and counts its pages.</summary>
-    Private Shared Function Pages(ByVal document As PrintDocument) As Integer
+    ''' <summary>Renders the table's document as the preview does.</summary>
+    Private Shared Function Render(ByVal document As PrintDocument) As PreviewPageInfo()
         document.PrintController = New PreviewPrintController()
         document.Print()
-        Return CType(document.PrintController, PreviewPrintController).GetPreviewPageInfo().Length
+        Return CType(document.PrintController, PreviewPrintController).GetPreviewPageInfo()
+    End Function
+
+    Private Shared Function Pages(ByVal document As PrintDocument) As Integer
+        Return Render(document).Length
+    End Function
+
+    ''' <summary>What was printed, as the count of the pages' dark pixels.</summary>
+    Private Shared Function Ink(ByVal document As PrintDocument) As Integer
+        Dim count As Integer = 0
+        For Each page In Render(document)
+            Dim image = New Bitmap(page.Image)
+            Dim data = image.LockBits(New Rectangle(Point.Empty, image.Size), Imaging.ImageLockMode.ReadOnly, Imaging.PixelFormat.Format32bppArgb)
+            Dim pixels(data.Width * data.Height - 1) As Integer
+            Runtime.InteropServices.Marshal.Copy(data.Scan0, pixels, 0, pixels.Length)
+            image.UnlockBits(data)
+            count += pixels.Count(Function(p) (p And &HFF) < 128 AndAlso (p >> 24 And &HFF) > 0)
+        Next
+        Return count
     End Function
 
     <Fact>
@@ -19,6 +37,10 @@ Public Class PrintTests
                        DeviceTests.Row(f.ProductsBindingSource, r * 100)("Name") = "Prodotto " & r
                    Next
                    Assert.Equal(1, Pages(f.PrintProducts))
+                   ' The last slot prints too.
+                   Dim before As Integer = Ink(f.PrintProducts)
+                   DeviceTests.Row(f.ProductsBindingSource, 998)("Name") = "Ultimo"
+                   Assert.True(Ink(f.PrintProducts) > before)
                    For r As Integer = 0 To 199
                        DeviceTests.Row(f.ProductsBindingSource, r)("Code") = "P" & r
                    Next
