@@ -284,7 +284,7 @@ Partial Public Class FormMain
                 If grid.SelectedCells.Count > 0 Then
                     Me.Cursor = Cursors.WaitCursor
 
-                    Dim selText As String = Clipboard.GetText(TextDataFormat.Text)
+                    Dim selText As String = Clipboard.GetText(TextDataFormat.UnicodeText)
                     ' Single-line text cannot hold both a header and a record, so nothing is
                     ' pasted.
                     If selText.Contains(vbLf) Then

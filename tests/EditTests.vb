@@ -86,6 +86,7 @@ Public Class EditTests
                        DeviceTests.Row(f.ProductsBindingSource, r)("Code") = "C" & r
                        DeviceTests.Row(f.ProductsBindingSource, r)("Price") = r + 1
                    Next
+                   DeviceTests.Row(f.ProductsBindingSource, 1)("Name") = "T 5° 2€ !"
                    g.ClearSelection()
                    g.Rows(0).Selected = True
                    g.Rows(1).Selected = True
@@ -99,11 +100,18 @@ Public Class EditTests
                    f.PasteToolStrip.PerformClick()
                    Assert.Equal({"C0", "C1"}, {g(f.ColumnProductCode.Index, 5).Value, g(f.ColumnProductCode.Index, 6).Value})
                    Assert.Equal(2D, CDec(g(f.ColumnProductPrice.Index, 6).Value))
-                   ' Records of another table are not pasted.
+                   Assert.Equal("T 5° 2€ !", g(f.ColumnProductName.Index, 6).Value)
+                   ' A customer (its header holds "Città") pastes onto customers; records of
+                   ' another table are not pasted.
                    Ui.Call(f, "SelectTable", 1)
+                   DeviceTests.Row(f.CustomersBindingSource, 0)("Name") = "Rossi"
                    f.DataGridCustomers.ClearSelection()
                    f.DataGridCustomers.Rows(0).Selected = True
                    f.CopyContextMenu.PerformClick()
+                   f.DataGridCustomers.ClearSelection()
+                   f.DataGridCustomers.Rows(4).Selected = True
+                   f.PasteContextMenu.PerformClick()
+                   Assert.Equal("Rossi", DeviceTests.Row(f.CustomersBindingSource, 4)("Name"))
                    Ui.Call(f, "SelectTable", 0)
                    g.ClearSelection()
                    g.Rows(5).Selected = True
