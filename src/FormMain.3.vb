@@ -677,18 +677,41 @@ Partial Public Class FormMain
     Private Sub DataGridProducts_DataError(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles DataGridProducts.DataError
         Try
             ' Errors raised while scrolling, deleting rows or measuring preferred size are
-            ' ignored. A failed commit in a numeric product column resets the cell to 0; any other
-            ' error cancels the edit.
+            ' ignored. A failed commit in a numeric product column resets the cell to 0; then, as
+            ' for any other error, the edit is cancelled, so the cell shows its stored value.
             If Not e.Context = DataGridViewDataErrorContexts.Scroll And Not e.Context = DataGridViewDataErrorContexts.RowDeletion And Not e.Context = DataGridViewDataErrorContexts.PreferredSize Then
                 If e.Context = DataGridViewDataErrorContexts.Commit And (e.ColumnIndex = DataGridProducts.Columns("ColumnProductTare").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductPrice").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductExpiry").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductUnitWeight").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductEan").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCategoryId").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCustomerId").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCategoryIdName").Index Or e.ColumnIndex = DataGridProducts.Columns("ColumnProductCustomerIdName").Index) Then
-                    DataGridProducts(e.ColumnIndex, e.RowIndex).Value = 0
-                Else
-                    DataGridProducts.CancelEdit()
+                    ' A category or customer chosen by name stores the record's ID, which the
+                    ' editing combo box holds as its SelectedValue.
+                    Dim combo As ComboBox = TryCast(DataGridProducts.EditingControl, ComboBox)
+                    If combo IsNot Nothing AndAlso combo.SelectedValue IsNot Nothing Then
+                        DataGridProducts(e.ColumnIndex, e.RowIndex).Value = combo.SelectedValue
+                    Else
+                        DataGridProducts(e.ColumnIndex, e.RowIndex).Value = 0
+                    End If
                 End If
+                DataGridProducts.CancelEdit()
             End If
         Catch ex As Exception
             MsgBox(e.Exception.Message)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Category and customer cells show the record's name
+    ''' </summary>
+    ''' <param name="sender">Sender</param>
+    ''' <param name="e">Event arguments</param>
+    Private Sub DataGridProducts_CellFormatting(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs) Handles DataGridProducts.CellFormatting
+        Dim column As DataGridViewComboBoxColumn = TryCast(DataGridProducts.Columns(e.ColumnIndex), DataGridViewComboBoxColumn)
+        If column IsNot Nothing AndAlso column.ValueMember <> String.Empty AndAlso TypeOf e.Value Is Integer Then
+            Dim source As BindingSource = CType(column.DataSource, BindingSource)
+            Dim index As Integer = source.Find(column.ValueMember, e.Value)
+            If index >= 0 Then
+                e.Value = CType(source(index), DataRowView)(column.DisplayMember)
+                e.FormattingApplied = True
+            End If
+        End If
     End Sub
 
     ''' <summary>

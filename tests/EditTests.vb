@@ -62,8 +62,14 @@ Public Class EditTests
                    ' A bad number in a numeric product cell becomes 0.
                    Type(g, f.ColumnProductTare.Index, 2, "1,5")
                    Assert.Equal(1.5D, g(f.ColumnProductTare.Index, 2).Value)
-                   Type(g, f.ColumnProductTare.Index, 2, "abc")
-                   Assert.Equal(0D, CDec(g(f.ColumnProductTare.Index, 2).Value))
+                   Type(g, f.ColumnProductPrice.Index, 2, "abc")
+                   Assert.Equal(0D, CDec(g(f.ColumnProductPrice.Index, 2).Value))
+                   Assert.False(g.IsCurrentCellInEditMode)
+                   ' A category chosen by its name stores its ID and shows the name.
+                   DeviceTests.Row(f.CategoriesBindingSource, 0)("Name") = "FR"
+                   Type(g, f.ColumnProductCategoryIdName.Index, 2, "FR")
+                   Assert.Equal(1, CInt(g(f.ColumnProductCategoryId.Index, 2).Value))
+                   Assert.Equal("FR", g(f.ColumnProductCategoryIdName.Index, 2).FormattedValue)
                    ' Characters from 127 up are refused but € and °.
                    g.CurrentCell = g(f.ColumnProductCode.Index, 3)
                    g.BeginEdit(True)
