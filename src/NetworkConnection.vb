@@ -126,20 +126,20 @@ Public Class NetworkConnection
                 ' Cambiamenti di Status prima di terminare il Thread
                 connectionStatus = DISCONNECTED
                 RaiseEvent ConnectionChange(strAddress, connectionStatus)
-                ' termina il Thread
-                readThread.Abort()
+                ' termina il Thread, se non è il Thread di lettura stesso: doRead esce da solo
+                If readThread IsNot Threading.Thread.CurrentThread Then readThread.Abort()
 
             Else
                 ' Cambiamenti di Status 
                 connectionStatus = DISCONNECTED
                 RaiseEvent ConnectionChange(strAddress, connectionStatus)
             End If
-            ' Chiude la connessione
-            If tcpServer IsNot Nothing AndAlso tcpServer.Connected Then
+            ' Chiude la connessione, anche se il dispositivo l'ha già interrotta
+            If tcpServer IsNot Nothing Then
                 tcpServer.Close()
             End If
 
-            If udpServer IsNot Nothing AndAlso udpServer.Client IsNot Nothing AndAlso udpServer.Client.Connected Then
+            If udpServer IsNot Nothing Then
 
                 udpServer.Close()
             End If
@@ -389,7 +389,13 @@ Public Class NetworkConnection
                 ' TcpClient.Connect blocks until the handshake completes or throws.
                 ' UdpClient.Connect only fixes the default remote endpoint, so for UDP the ping is
                 ' the only reachability check.
-                newTCPclient.Connect(strAddress, intPort)
+                Try
+                    newTCPclient.Connect(strAddress, intPort)
+                Catch
+                    ' The client that failed to connect is released before the error is reported.
+                    newTCPclient.Close()
+                    Throw
+                End Try
                 ' The field is assigned only after Connect succeeds.
                 tcpServer = newTCPclient
             ElseIf connectionMode = UDP Then
@@ -455,11 +461,11 @@ Public Class NetworkConnection
             ''''''''''''''''''''''''''''''''''''''''''
 
 
-            ' se è necessario trasmettere prima 
-            Dim bufsend() As Byte = System.Text.Encoding.Default.GetBytes(sendData)
+            ' se è necessario trasmettere prima. The command is taken and cleared in one step, so
+            ' one that SendCommand stores meanwhile waits for the next pass; a failed send is not
+            ' retried.
+            Dim bufsend() As Byte = System.Text.Encoding.Default.GetBytes(Interlocked.Exchange(sendData, String.Empty))
             If bufsend.Length > 0 Then
-                ' Cleared before sending, so a failed send is not retried.
-                sendData = String.Empty
                 ' Invio dati
                 Try
                     If connectionMode = TCP Then

@@ -12,6 +12,12 @@ Public Class DeviceTests
                    Assert.True(Found(f))
                    ' The stand-in weighs with 2 decimals.
                    Assert.Equal("N2", f.ColumnProductTare.DefaultCellStyle.Format)
+                   ' A link that fails is closed, and the scale is found again on a new one.
+                   Dim port As Object = Ui.Get(f, "NetworkPort")
+                   Dim link As Net.Sockets.TcpClient = Ui.Get(port, "tcpServer")
+                   link.Client.Shutdown(Net.Sockets.SocketShutdown.Send)
+                   Assert.True(Ui.Pump(Function() link.Client Is Nothing, 30000), "the failed link stays open")
+                   Assert.True(Ui.Pump(Function() Ui.Get(port, "tcpServer") IsNot link AndAlso CInt(Ui.Get(f, "status")) = 2, 30000))
                End Sub)
     End Sub
 
