@@ -47,10 +47,12 @@ Public Class FormDescrizioni
                             TxbDescriptions.Hide()
                             Dim TmpStart As Integer = TxbDescriptions.SelectionStart
                             Dim TmpLen As Integer = TxbDescriptions.SelectionLength
-                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(TmpStart, 1)
+                            ' The break before the cursor goes; at a soft break, so does the
+                            ' character before it, since the wrapping would put the break back.
+                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(TmpStart - 1, 1)
                             TmpStart -= 1
                             If precChar = ControlChars.FormFeed Then
-                                TxbDescriptions.Text = TxbDescriptions.Text.Remove(TmpStart, 1)
+                                TxbDescriptions.Text = TxbDescriptions.Text.Remove(TmpStart - 1, 1)
                                 TmpStart -= 1
                             End If
                             TxbDescriptions.SelectionLength = TmpLen
@@ -93,7 +95,9 @@ Public Class FormDescrizioni
                             TxbDescriptions.Hide()
                             Dim TmpStart As Integer = TxbDescriptions.SelectionStart
                             Dim TmpLen As Integer = TxbDescriptions.SelectionLength
-                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(TmpStart, 2)
+                            ' A hard break goes alone; a soft break goes with the character after
+                            ' it, since the wrapping would put the break back.
+                            TxbDescriptions.Text = TxbDescriptions.Text.Remove(TmpStart, If(succChar = ControlChars.FormFeed, 2, 1))
                             TxbDescriptions.SelectionLength = TmpLen
                             TxbDescriptions.SelectionStart = TmpStart
                             TxbDescriptions.Show()
@@ -200,10 +204,10 @@ Public Class FormDescrizioni
             PnlLegend.Visible = True
             If NumOldLines > 28 Then
                 ' SetLineColors has already run and shown the box; the old Rtf brings back its own
-                ' colours.
+                ' colours, and the cursor goes back where it was in that text.
                 TxbDescriptions.Rtf = lastTextDescriptions
-                TxbDescriptions.SelectionStart = TmpCursor
-                TxbDescriptions.SelectionLength = TmpLen
+                TxbDescriptions.SelectionStart = lastStartDescriptions
+                TxbDescriptions.SelectionLength = lastLenDescriptions
                 Beep()
             End If
         Else

@@ -813,9 +813,9 @@ Partial Public Class FormMain
             Else
                 If IsNumeric(tmp.Text) Then
                     ' Ids are 1-based and positions 0-based, so "12" moves to position 11. Values
-                    ' below 1 go to the first record. IsNumeric also accepts decimals, which CInt
-                    ' rounds: "2.6" gives position 2.
-                    Dim id As Integer = CInt(tmp.Text) - 1
+                    ' below 1 go to the first record, values past the list, however large, to the
+                    ' last. IsNumeric also accepts decimals, which CInt rounds: "2.6" gives position 2.
+                    Dim id As Integer = CInt(Math.Min(Math.Max(CDbl(tmp.Text), 0), bs.Count + 1)) - 1
                     If id < 0 Then
                         id = 0
                     ElseIf id > bs.Count Then

@@ -107,20 +107,17 @@ Public Class FormOpzioni
             xml_clienti_citta_node_list = x_doc.SelectNodes("archivio/clienti/citta")
             xml_clienti_iva_node_list = x_doc.SelectNodes("archivio/clienti/iva")
 
-            ' Fixed 999 positions, 0 to 998. A position past the end of a node list or of a
-            ' binding source throws and is skipped by the empty Catch, so a shorter archive leaves
-            ' the remaining rows unchanged.
+            ' Fixed 999 positions, 0 to 998. Products and customers past the end of their entries
+            ' leave the remaining rows unchanged. Any other failure, such as an entry that lacks a
+            ' field, ends the import in the message below.
             For current_node_index = 0 To 998
-                Try
 
-                    ' Rows are taken by position in the current binding order and overwritten in
-                    ' place. No rows are added.
-                    Dim drv_product As DataRowView = DirectCast(FormMain.ProductsBindingSource(current_node_index), DataRowView)
-                    Dim drv_customer As DataRowView = DirectCast(FormMain.CustomersBindingSource(current_node_index), DataRowView)
+                ' Rows are taken by position in the current binding order and overwritten in
+                ' place. No rows are added.
+                Dim drv_product As DataRowView = DirectCast(FormMain.ProductsBindingSource(current_node_index), DataRowView)
+                Dim drv_customer As DataRowView = DirectCast(FormMain.CustomersBindingSource(current_node_index), DataRowView)
 
-                    ' All steps share one Try. A failure in a product field leaves the fields
-                    ' already written and skips the rest of the row, including the customer at
-                    ' this position.
+                If current_node_index < x_doc.SelectNodes("archivio/articoli").Count Then
                     drv_product.Item("Code") = xml_articoli_codice_node_list.Item(current_node_index).InnerText
                     drv_product.Item("Name") = xml_articoli_descr_node_list.Item(current_node_index).InnerText
                     ' Non-numeric or empty text becomes 0. CDec parses with the current culture,
@@ -147,7 +144,9 @@ Public Class FormOpzioni
                     Else
                         drv_product.Item("UnitWeight") = 0
                     End If
-                    If IsNumeric(xml_articoli_codEan_node_list.Item(current_node_index).InnerText) Then
+                    ' A number too large for the field, such as a whole thirteen-digit barcode,
+                    ' becomes 0 as well.
+                    If IsNumeric(xml_articoli_codEan_node_list.Item(current_node_index).InnerText) AndAlso Math.Abs(CDbl(xml_articoli_codEan_node_list.Item(current_node_index).InnerText)) <= Integer.MaxValue Then
                         drv_product.Item("Ean") = CInt(xml_articoli_codEan_node_list.Item(current_node_index).InnerText)
                     Else
                         drv_product.Item("Ean") = 0
@@ -233,26 +232,26 @@ Public Class FormOpzioni
                     descriptions = xml_articoli_ingred01_node_list.Item(current_node_index).InnerText & descriptions
 
                     drv_product.Item("Descriptions") = descriptions
+                End If
 
-                    ' Customer n is paired with product n only through the shared index. A failure
-                    ' above leaves this customer row untouched.
+                ' Customer n is paired with product n only through the shared index, and is
+                ' imported whether or not there is a product n.
+                If current_node_index < x_doc.SelectNodes("archivio/clienti").Count Then
                     drv_customer.Item("Code") = xml_clienti_codice_node_list.Item(current_node_index).InnerText
                     drv_customer.Item("Name") = xml_clienti_descr_node_list.Item(current_node_index).InnerText
                     drv_customer.Item("Address") = xml_clienti_indiriz_node_list.Item(current_node_index).InnerText
                     drv_customer.Item("City") = xml_clienti_citta_node_list.Item(current_node_index).InnerText
                     drv_customer.Item("Iva") = xml_clienti_iva_node_list.Item(current_node_index).InnerText
-
-                Catch
-                End Try
+                End If
             Next
 
-            ' Reached after all 999 positions, since per-row errors never leave the loop.
             xml_text_reader.Close()
 
             ' This is the only place that reports success. BtnConvert_Click then closes the form.
             Me.DialogResult = Windows.Forms.DialogResult.OK
 
         Catch
+            xml_text_reader.Close()
             MsgBox("Impossibile aprire il file  " & Chr(34) & xml_file_path & Chr(34) & " .  Verificare che il file non sia in uso da un'altra applicazione .     ", MsgBoxStyle.Exclamation)
             Me.DialogResult = Windows.Forms.DialogResult.Cancel
         End Try

@@ -25,6 +25,8 @@ Public Class FormRicerca
     Private downPressed As Boolean
     Private upPressed As Boolean
     Private countUpDownPressed As Integer
+    ' The fonts of the chosen and of the other field links, made once for every search.
+    Private Shared ReadOnly boldLinkFont As New Font("Tahoma", 9, FontStyle.Bold), regularLinkFont As New Font("Tahoma", 9, FontStyle.Regular)
 
 #Region "Proprieta' controllo"
     ''' <summary>
@@ -102,12 +104,11 @@ Public Class FormRicerca
     End Sub
     ''' <summary>
     ''' currentParameter is 0 and the first search uses field 1, so the column layout and
-    ''' autocomplete are built on this first pass. The filter is set before the data is read; the
-    ''' BindingSource keeps it and applies it once ReadXml fills the tables.
+    ''' autocomplete are built on this first pass. The data is read first, so that the first
+    ''' search finds and selects the record with the given id.
     ''' </summary>
     Private Sub FormRicerca_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         currentParameter = 0
-        SetSerchTable()
 
         ' In VB a Nothing string equals String.Empty, so a missing path also skips loading.
         If currentFile <> String.Empty Then
@@ -115,6 +116,7 @@ Public Class FormRicerca
             DataSetArchive.Clear()
             DataSetArchive.ReadXml(currentFile, XmlReadMode.ReadSchema)
         End If
+        SetSerchTable()
     End Sub
 #End Region
 
@@ -210,11 +212,11 @@ Public Class FormRicerca
                     Dim lnkLabel As LinkLabel = PnlMain.Controls("LinkLabel" & count.ToString())
                     If count = parameter Then
                         lnkLabel.LinkColor = Color.White
-                        lnkLabel.Font = New Font("Tahoma", 9, FontStyle.Bold)
+                        lnkLabel.Font = boldLinkFont
                         LblSearchParameter.Text = lnkLabel.Text & " :"
                     Else
                         lnkLabel.LinkColor = Color.Gainsboro
-                        lnkLabel.Font = New Font("Tahoma", 9, FontStyle.Regular)
+                        lnkLabel.Font = regularLinkFont
                     End If
                 Next
             End If
@@ -287,18 +289,18 @@ Public Class FormRicerca
                         End If
                     ElseIf parameter = 8 Then
                         If TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" ") <> String.Empty Then
-                            ' Find returns the position of the row whose Name matches exactly, or
-                            ' -1 when none does, and that number goes into the CategoryId
-                            ' comparison. An empty box gives 0.
+                            ' Find returns the position of the row whose Name matches exactly, and
+                            ' that row's ID goes into the CategoryId comparison; -1 when none
+                            ' does. An empty box gives 0.
                             Dim idx As Integer = CategoriesBindingSource.Find("Name", TxbSearchProduct.Text)
-                            pattern = idx.ToString()
+                            pattern = If(idx >= 0, DirectCast(CategoriesBindingSource(idx), DataRowView)("ID").ToString(), "-1")
                         Else
                             pattern = "0"
                         End If
                     ElseIf parameter = 9 Then
                         If TxbSearchProduct.Text.TrimStart(" ").TrimEnd(" ") <> String.Empty Then
                             Dim idx As Integer = CustomersBindingSource.Find("Name", TxbSearchProduct.Text)
-                            pattern = idx.ToString()
+                            pattern = If(idx >= 0, DirectCast(CustomersBindingSource(idx), DataRowView)("ID").ToString(), "-1")
                         Else
                             pattern = "0"
                         End If
@@ -476,8 +478,8 @@ Public Class FormRicerca
             Else
                 If IsNumeric(mTextBox.Text) Then
                     ' The box shows 1-based numbers and Position is 0-based, so "1" selects the
-                    ' first row.
-                    Dim idx As Integer = CInt(mTextBox.Text) - 1
+                    ' first row. A number past the list, however large, selects the last row.
+                    Dim idx As Integer = CInt(Math.Min(Math.Max(CDbl(mTextBox.Text), 0), mBindSource.Count + 1)) - 1
                     If idx < 0 Then
                         idx = 0
                     ElseIf idx > mBindSource.Count Then

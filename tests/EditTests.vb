@@ -39,6 +39,8 @@ Public Class EditTests
                    f.ActiveControl = f.TxbIdProduct
                    f.TxbIdProduct.Text = "12"
                    Assert.Equal(11, f.ProductsBindingSource.Position)
+                   f.TxbIdProduct.Text = "9e9"
+                   Assert.Equal(998, f.ProductsBindingSource.Position)
                    ' F7 on a WP-AN archive, which has no categories, keeps the table.
                    Ui.Call(f, "NewFileArc", ".odcw")
                    Key(f, Keys.F7)
@@ -147,15 +149,24 @@ Public Class EditTests
                    Ui.Pump(Function() Not f.ColumnProductDescriptions.ReadOnly, 3000)
                    Assert.False(f.ColumnProductDescriptions.ReadOnly)
                    DeviceTests.Row(f.ProductsBindingSource, 0)("Descriptions") = "prima" & vbLf & "seconda"
-                   Dim shown As String = Nothing
+                   Dim shown As String = Nothing, edited As New List(Of String)
                    Ui.OnDialog(Of PC_ARC.FormDescrizioni)(Sub(d)
                                                               shown = d.TxbDescriptions.Text
+                                                              ' Backspace after a line break, and Delete before one,
+                                                              ' remove the break alone.
+                                                              For Each k As Keys In {Keys.Back, Keys.Delete}
+                                                                  d.TxbDescriptions.Text = "uno" & vbLf & "due"
+                                                                  d.TxbDescriptions.SelectionStart = If(k = Keys.Back, 4, 3)
+                                                                  Raise(d.TxbDescriptions, "OnKeyDown", New KeyEventArgs(k))
+                                                                  edited.Add(d.TxbDescriptions.Text & d.TxbDescriptions.SelectionStart)
+                                                              Next
                                                               d.TxbDescriptions.Text = "prima" & vbLf & New String("x"c, 70)
                                                               d.BtnClose.PerformClick()
                                                           End Sub)
                    g.CurrentCell = g(f.ColumnProductDescriptions.Index, 0)
                    g.BeginEdit(True)
                    Assert.Equal("prima" & vbLf & "seconda", shown)
+                   Assert.Equal({"unodue3", "unodue3"}, edited)
                    Assert.Equal("prima" & vbLf & New String("x"c, 60) & vbLf & New String("x"c, 10), g.CurrentCell.Value)
                    Raise(f.LblDescriptionsEnabled, "OnClick", EventArgs.Empty)
                    Assert.True(Ui.Pump(Function() f.ColumnProductDescriptions.ReadOnly, 3000))

@@ -11,7 +11,9 @@ Public Class OtherTests
                    Dim xml As String = IO.Path.Combine(folder, "vecchio.xml")
                    Dim article As String = "<articoli><ucc>1</ucc><codice>A1</codice><descr>Mele</descr><prezzo>2,5</prezzo><tara>0,01</tara><stag>3</stag><scad>10</scad><codEan>123</codEan><formStp>2</formStp>" &
                        "<ingred01>uno</ingred01><ingred02></ingred02><ingred03>tre</ingred03>" & String.Concat(Enumerable.Range(4, 9).Select(Function(i) String.Format("<ingred{0:00}></ingred{0:00}>", i))) & "</articoli>"
-                   IO.File.WriteAllText(xml, "<archivio>" & article & "<clienti><ucc>1</ucc><codice>C1</codice><descr>Rossi</descr><indiriz>Via Roma</indiriz><citta>Milano</citta><iva>IT1</iva></clienti></archivio>")
+                   Dim customer As String = "<clienti><ucc>1</ucc><codice>C1</codice><descr>Rossi</descr><indiriz>Via Roma</indiriz><citta>Milano</citta><iva>IT1</iva></clienti>"
+                   ' A whole barcode in the second product, and more customers than products.
+                   IO.File.WriteAllText(xml, "<archivio>" & article & article.Replace(">123<", ">8001234567890<") & customer & customer & customer.Replace("Milano", "Torino") & "</archivio>")
                    Dim target As String = IO.Path.Combine(folder, "vecchio.odcw")
                    Ui.OnDialog(Of PC_ARC.FormOpzioni)(Sub(d)
                                                           ' The file dialogs answer as the user picking the file.
@@ -35,6 +37,17 @@ Public Class OtherTests
                                 {p("Code"), p("Name"), p("Price"), p("Tare"), p("UnitWeight"), p("Expiry"), p("Ean"), p("PrintFormat"), p("Descriptions")}.Select(Function(v) v.ToString()))
                    Assert.Equal("Milano", DeviceTests.Row(f.CustomersBindingSource, 0)("City"))
                    Assert.Contains("Rossi", IO.File.ReadAllText(target))
+                   p = DeviceTests.Row(f.ProductsBindingSource, 1)
+                   Assert.Equal({"0", "uno" & Chr(12) & Chr(12) & "tre"}, {p("Ean").ToString(), p("Descriptions")})
+                   Assert.Equal({"Milano", "Torino"}, {DeviceTests.Row(f.CustomersBindingSource, 1)("City"), DeviceTests.Row(f.CustomersBindingSource, 2)("City")})
+                   ' An entry that lacks a field is reported, not taken as converted.
+                   IO.File.WriteAllText(xml, "<archivio>" & article.Replace("<descr>Mele</descr>", "") & "</archivio>")
+                   Dim options As New PC_ARC.FormOpzioni()
+                   options.OpenFileXmlDialog.FileName = xml
+                   Ui.Answer(MsgBoxResult.Ok)
+                   Ui.Call(options, "OpenFileXmlDialog_FileOk", options.OpenFileXmlDialog, New CancelEventArgs())
+                   Assert.Equal(DialogResult.Cancel, options.DialogResult)
+                   Assert.Contains(Ui.Messages, Function(m) m.StartsWith("Impossibile aprire il file"))
                End Sub)
     End Sub
 

@@ -39,6 +39,37 @@ Public Class SearchTests
                    Assert.Equal(4, f.CustomersBindingSource.Position)
                    Search(f, f.BtnSearchCategory, -1, "verd")
                    Assert.Equal(8, f.CategoriesBindingSource.Position)
+                   ' Products by the name of their customer (Bianchi, ID 5), in an archive whose
+                   ' customers start at ID 1.
+                   DeviceTests.Row(f.ProductsBindingSource, 3)("CustomerId") = 5
+                   Ui.Call(f, "SaveFileDialog_FileOk", f.SaveFileDialog, New CancelEventArgs())
+                   Dim file As String = f.SaveFileDialog.FileName
+                   IO.File.WriteAllText(file, Text.RegularExpressions.Regex.Replace(IO.File.ReadAllText(file), "<Customers>\s*<ID>0</ID>.*?</Customers>", "", Text.RegularExpressions.RegexOptions.Singleline))
+                   Search(f, f.BtnSearchProduct, 9, "Bianchi")
+                   Assert.Equal(3, f.ProductsBindingSource.Position)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DialogOpensOnTheCurrentRecordAndTakesAnyRecordNumber()
+        Ui.Run(Sub()
+                   Dim f = SavedArchive("ricerca.odcl")
+                   f.ProductsBindingSource.Position = 6
+                   Search(f, f.BtnSearchProduct, -1, "")
+                   Assert.Equal(6, f.ProductsBindingSource.Position)
+                   Dim failure As Exception = Nothing
+                   Ui.OnDialog(Of PC_ARC.FormRicerca)(Sub(d)
+                                                          Try
+                                                              d.ActiveControl = d.TxbIdProduct
+                                                              d.TxbIdProduct.Text = "9e9"
+                                                          Catch ex As Exception
+                                                              failure = ex
+                                                          End Try
+                                                          d.BtnClose.PerformClick()
+                                                      End Sub)
+                   EditTests.Raise(f.BtnSearchProduct, "OnClick", EventArgs.Empty)
+                   Assert.Null(failure)
+                   Assert.Equal(998, f.ProductsBindingSource.Position)
                End Sub)
     End Sub
 
