@@ -453,7 +453,7 @@ Partial Public Class FormMain
         Dim indexCategories As Integer = CategoriesBindingSource.Position
         Dim indexFreetext As Integer = FreetextBindingSource.Position
 
-        If filePath = mainPath And Me.Name = DEFAULT_NAME Then
+        If filePath = mainPath And fileName = DEFAULT_NAME Then
             NewFileArc(fileExt)
         Else
             OpenFileArc(filePath, fileName, fileExt)

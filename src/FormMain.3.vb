@@ -130,7 +130,7 @@ Partial Public Class FormMain
                                     ' Escaping keeps line breaks inside a value from splitting the
                                     ' clipboard record. PasteRecord turns the same three tokens
                                     ' back into characters.
-                                    selText &= grid(c, selectedRows(r)).Value.ToString().Replace(vbLf, "<LF>").Replace(ControlChars.NewLine, "<CRLF>").Replace(vbFormFeed, "<FF>")
+                                    selText &= grid(c, selectedRows(r)).Value.ToString().Replace(ControlChars.NewLine, "<CRLF>").Replace(vbLf, "<LF>").Replace(vbFormFeed, "<FF>")
                                 Else
                                     ' An unselected cell in a selected row still takes a field,
                                     ' written as "<null>". Every record therefore has one field
@@ -181,6 +181,9 @@ Partial Public Class FormMain
             ' Set even when only the editing text box was cut.
             fileSaved = False
         Catch
+            ' Cells already cleared stay cleared.
+            Me.Cursor = Cursors.Default
+            fileSaved = False
             Exit Sub
         End Try
     End Sub
@@ -240,7 +243,7 @@ Partial Public Class FormMain
                                     selText &= vbTab
                                 End If
                                 If grid(c, selectedRows(r)).Selected Then
-                                    selText &= grid(c, selectedRows(r)).Value.ToString().Replace(vbLf, "<LF>").Replace(ControlChars.NewLine, "<CRLF>").Replace(vbFormFeed, "<FF>")
+                                    selText &= grid(c, selectedRows(r)).Value.ToString().Replace(ControlChars.NewLine, "<CRLF>").Replace(vbLf, "<LF>").Replace(vbFormFeed, "<FF>")
                                 Else
                                     selText &= "<null>"
                                 End If
@@ -363,6 +366,9 @@ Partial Public Class FormMain
             ' Set even when nothing was pasted, for example when the header did not match.
             fileSaved = False
         Catch
+            ' Rows already written keep their new values.
+            Me.Cursor = Cursors.Default
+            fileSaved = False
             Exit Sub
         End Try
     End Sub
@@ -635,6 +641,8 @@ Partial Public Class FormMain
             ' control without the filter.
             Dim tb As TextBox = CType(e.Control, TextBox)
             If tb IsNot Nothing Then
+                ' The grid shows the same text box for each edit, so the filter is added once.
+                RemoveHandler tb.KeyPress, AddressOf DataGridCell_KeyPress
                 AddHandler tb.KeyPress, AddressOf DataGridCell_KeyPress
             End If
         Catch

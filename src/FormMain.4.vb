@@ -38,7 +38,6 @@ Partial Public Class FormMain
                     ' The row being edited still holds its old value, which differs from the new
                     ' one, so it does not match itself.
                     If BindingSource.Count > 0 Then
-                        BindingSource.Dispose()
                         If MsgBox(DataGrid.Columns(e.ColumnIndex).HeaderText & "  '" & modifiedRecord & "'  già presente in archivio !  Continuare con le modifiche ?    ", vbYesNo) = vbNo Then
                             ' Cancel keeps the focus in the cell. CancelEdit restores the old
                             ' value, and BeginEdit(True) reopens the cell with the text selected.
@@ -47,6 +46,7 @@ Partial Public Class FormMain
                             DataGrid.BeginEdit(True)
                         End If
                     End If
+                    BindingSource.Dispose()
                 End If
             End If
         Catch
@@ -125,7 +125,7 @@ Partial Public Class FormMain
         Dim FullPath As String = OpenFileDialog.FileName
         Dim File = My.Computer.FileSystem.GetFileInfo(FullPath)
         ' OpenFileArc takes the folder, the name without extension and the extension separately.
-        OpenFileArc(File.DirectoryName, File.Name.Replace(File.Extension, String.Empty), File.Extension)
+        OpenFileArc(File.DirectoryName, IO.Path.GetFileNameWithoutExtension(File.Name), File.Extension)
     End Sub
     Private Sub BtnSearchProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSearchProduct.Click, BtnSearchCustomer.Click, BtnSearchCategory.Click
         '                 routine richiamata anche nelle Tlp di Clienti o Categorie
@@ -169,7 +169,7 @@ Partial Public Class FormMain
         ' chosen table's layout.
         Dim LocationOnScreen As Point = TlpProducts.PointToScreen(LocationOrigin)
         FormSearch.Location = LocationOnScreen
-        If filePath <> mainPath Or Me.Name <> DEFAULT_NAME Then FormSearch.file = filePath & "\" & fileName & fileExt
+        If filePath <> mainPath Or fileName <> DEFAULT_NAME Then FormSearch.file = filePath & "\" & fileName & fileExt
         FormSearch.ShowDialog()
 
         'se id>0  al ritorno dalla ricerca posiziona il bindingSource
@@ -189,6 +189,7 @@ Partial Public Class FormMain
                 DataGridCategories.CurrentRow.Selected = True
             End If
         End If
+        FormSearch.Dispose()
     End Sub
     '----------------------- AZIONI MENU MODIFICA DATAGRID, MENU CONTESTUALE ---------------
     '                            E TOOLBAR --------------------------
@@ -632,8 +633,8 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
         Dim cells As DataRowView = CType(ProductsBindingSource(idProduct - 1), DataRowView)
         command += cells("ID").ToString.PadLeft(3, "0"c) & "T"
         command += (descriptionRow + 1).ToString.PadLeft(2, "0"c)
-        ' Form feeds count as line breaks, and each line is one description row.
-        Dim descriptions As String() = cells("Descriptions").ToString.Replace(vbFormFeed, vbLf).Split(vbLf)
+        ' Form feeds and Windows line breaks count as line breaks, and each line is one description row.
+        Dim descriptions As String() = cells("Descriptions").ToString.Replace(vbCrLf, vbLf).Replace(vbFormFeed, vbLf).Split(vbLf)
         ' A row index past the last line sends the row number with empty text.
         If descriptions.Length > descriptionRow Then command += descriptions(descriptionRow).Replace(vbLf, String.Empty)
         status = 5

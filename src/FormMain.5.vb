@@ -142,10 +142,9 @@ Partial Public Class FormMain
             Dim row As DataRowView = ProductsBindingSource(id)
             row("Code") = fields(1)
             row("Name") = fields(2)
-            ' CDbl parses with the current culture, so the dot sent by the terminal is turned into
-            ' a comma. This assumes the decimal separator is a comma.
-            row("Tare") = CDbl(fields(3).Replace(".", ","))
-            row("Price") = CDbl(fields(4).Replace(".", ","))
+            ' The terminal sends a dot as the decimal separator, whatever the machine's culture.
+            row("Tare") = Double.Parse(fields(3), Globalization.CultureInfo.InvariantCulture)
+            row("Price") = Double.Parse(fields(4), Globalization.CultureInfo.InvariantCulture)
             row("Expiry") = CInt(fields(5))
             ' Only "C" maps to "Corpo". Any other value, including an empty one, becomes "Peso".
             If fields(6) = "C" Then
@@ -153,7 +152,7 @@ Partial Public Class FormMain
             Else
                 row("PerUnit") = "Peso"
             End If
-            row("UnitWeight") = CDbl(fields(7).Replace(".", ","))
+            row("UnitWeight") = Double.Parse(fields(7), Globalization.CultureInfo.InvariantCulture)
             row("Ean") = CInt(fields(8))
             ' "0" is shown as "Std". Any other code is stored as received.
             If fields(9) = "0" Then

@@ -297,14 +297,15 @@ Partial Public Class FormMain
             ' rebuilt.
             SetColumnsByScale(currentScale)
         End If
+        fi.Dispose()
     End Sub
 
     Private Sub ScaleToolStrip_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleToolStrip.SelectedIndexChanged
         'Change the current scale
         currentScale = ScaleToolStrip.SelectedIndex
 
-        'Check if current scale can manage descriptions
-        If scaleParameters(4).Item(currentScale) Then
+        'Check if current scale can manage descriptions; with no scale (-1) the rows are 12
+        If currentScale >= 0 AndAlso scaleParameters(4).Item(currentScale) Then
             maxDescriptionRows = MAX_DESCRIPTION_ROWS_EXP
         Else
             ' Without expansion, a product holds at most 12 description rows.
@@ -471,6 +472,8 @@ Partial Public Class FormMain
         ' landscape width.
         If fileExt = LA688_EXT Then
             'Change the font dimensions for .la688 (7 Product fields) 
+            fontRegular.Dispose()
+            fontBold.Dispose()
             fontRegular = New Font("Arial", 6, FontStyle.Regular, GraphicsUnit.Point)
             fontBold = New Font("Arial", 6, FontStyle.Bold, GraphicsUnit.Point)
         End If
@@ -673,6 +676,9 @@ Partial Public Class FormMain
             countPrintingRecord += 1
         End While
 
+        fontRegular.Dispose()
+        fontBold.Dispose()
+        fontTitle.Dispose()
         ' More pages are requested while rows remain.
         If countPrintingRecord < DataGridProducts.RowCount Then
             e.HasMorePages = True
@@ -745,6 +751,9 @@ Partial Public Class FormMain
             countPrintingRecord += 1
         End While
 
+        fontRegular.Dispose()
+        fontBold.Dispose()
+        fontTitle.Dispose()
         If countPrintingRecord < DataGridCustomers.RowCount Then
             e.HasMorePages = True
         Else
@@ -810,6 +819,9 @@ Partial Public Class FormMain
             countPrintingRecord += 1
         End While
 
+        fontRegular.Dispose()
+        fontBold.Dispose()
+        fontTitle.Dispose()
         If countPrintingRecord < DataGridCategories.RowCount Then
             e.HasMorePages = True
         Else

@@ -53,6 +53,9 @@ Partial Public Class FormMain
             If currentYPosition + _printFontNext.GetHeight(e.Graphics) + cellMargin > e.MarginBounds.Bottom Then
                 countPrintingRecord = row
                 e.HasMorePages = True
+                _printFontNext.Dispose()
+                _printFontTitle.Dispose()
+                _printFontHeader.Dispose()
                 Exit Sub
             End If
             ' Only the rows with a head or a text are printed.
@@ -67,6 +70,9 @@ Partial Public Class FormMain
             End If
         Next
 
+        _printFontNext.Dispose()
+        _printFontTitle.Dispose()
+        _printFontHeader.Dispose()
         countPrintingRecord = 0
     End Sub
 
@@ -87,9 +93,8 @@ Partial Public Class FormMain
         optionDialog.ShowDialog()
         If optionDialog.DialogResult = DialogResult.OK Then
             ' Proposes the XML file's name with the archive extension, e.g. "clienti.xml" becomes
-            ' "clienti.odcw". Replace changes every ".xml" in the full path, including folder
-            ' names.
-            Dim fileTemp As New FileInfo(optionDialog.OpenFileXmlDialog.FileName.Replace(".xml", WPAN_EXT))
+            ' "clienti.odcw". Only the extension changes, whatever its case.
+            Dim fileTemp As New FileInfo(Path.ChangeExtension(optionDialog.OpenFileXmlDialog.FileName, WPAN_EXT))
             ' Remove(0, 1) drops the leading dot, since DefaultExt is given without it.
             SaveFileDialog.DefaultExt = WPAN_EXT.Remove(0, 1)
             SaveFileDialog.Filter = "Archivio Ixdezo WP-AN (*.odcw)|*.odcw"
@@ -105,6 +110,7 @@ Partial Public Class FormMain
                 NewFileArc(originalFileExt)
             End If
         End If
+        optionDialog.Dispose()
     End Sub
 
     Private Sub SummaryMenuStrip_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SummaryMenuStrip.Click

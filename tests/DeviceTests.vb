@@ -95,8 +95,9 @@ Public Class DeviceTests
         Ui.Run(Sub()
                    Dim f = Ready(True)
                    Ui.Set(f, "descriptionsEnabled", True)
+                   Dim product As String = "A002" & vbTab & "P2" & vbTab & "Pere" & vbTab & "  0.015" & vbTab & "     3.20" & vbTab & "   7" & vbTab & "C" & vbTab & "  0.500" & vbTab & "000042" & vbTab & "3" & vbTab & "002" & vbTab & "001" & vbTab
                    IO.File.AppendAllLines(Scale.Memory, {
-                       "A002" & vbTab & "P2" & vbTab & "Pere" & vbTab & "  0.015" & vbTab & "     3.20" & vbTab & "   7" & vbTab & "C" & vbTab & "  0.500" & vbTab & "000042" & vbTab & "3" & vbTab & "002" & vbTab & "001" & vbTab,
+                       product,
                        "D002T01" & vbTab & "Origine: Italia",
                        "C002" & vbTab & "C2" & vbTab & "Bianchi" & vbTab & "Via Po 1" & vbTab & "Torino" & vbTab & "IT01" & vbTab,
                        "G002" & vbTab & "Verdura" & vbTab,
@@ -111,6 +112,18 @@ Public Class DeviceTests
                    Assert.Equal("Torino", Row(f.CustomersBindingSource, 1)("City"))
                    Assert.Equal("Verdura", Row(f.CategoriesBindingSource, 1)("Name"))
                    Assert.Equal("8-13", Row(f.FreetextBindingSource, 1)("Text"))
+                   ' Where the decimal separator is a dot, the product's reply reads the same.
+                   Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   Try
+                       Ui.Set(f, "descriptionsEnabled", False)
+                       SelectRow(f, 0, 1)
+                       Ui.Set(f, "DataTransfer", True)
+                       Ui.Call(f, "DataReceived", ChrW(2) & "R" & product & ChrW(3) & CStr(Ui.Call(f, "CheckSum", "R" & product)) & ChrW(4))
+                   Finally
+                       Threading.Thread.CurrentThread.CurrentCulture = culture
+                   End Try
+                   Assert.Equal({0.015D, 3.2D, 0.5D}, {CDec(p("Tare")), CDec(p("Price")), CDec(p("UnitWeight"))})
                End Sub)
     End Sub
 

@@ -95,6 +95,7 @@ Public Class EditTests
                        DeviceTests.Row(f.ProductsBindingSource, r)("Price") = r + 1
                    Next
                    DeviceTests.Row(f.ProductsBindingSource, 1)("Name") = "T 5° 2€ !"
+                   DeviceTests.Row(f.ProductsBindingSource, 0)("Descriptions") = "uno" & vbCrLf & "due"
                    g.ClearSelection()
                    g.Rows(0).Selected = True
                    g.Rows(1).Selected = True
@@ -109,6 +110,7 @@ Public Class EditTests
                    Assert.Equal({"C0", "C1"}, {g(f.ColumnProductCode.Index, 5).Value, g(f.ColumnProductCode.Index, 6).Value})
                    Assert.Equal(2D, CDec(g(f.ColumnProductPrice.Index, 6).Value))
                    Assert.Equal("T 5° 2€ !", g(f.ColumnProductName.Index, 6).Value)
+                   Assert.Equal("uno" & vbCrLf & "due", g(f.ColumnProductDescriptions.Index, 5).Value)
                    ' A customer (its header holds "Città") pastes onto customers; records of
                    ' another table are not pasted.
                    Ui.Call(f, "SelectTable", 1)
