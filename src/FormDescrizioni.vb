@@ -59,7 +59,9 @@ Public Class FormDescrizioni
                             TxbDescriptions.SelectionStart = TmpStart
                             TxbDescriptions.Show()
                             TxbDescriptions.Focus()
-                            e.Handled = True
+                            ' The key's character is suppressed too, or the box would delete one
+                            ' more character.
+                            e.SuppressKeyPress = True
                         End If
                     Catch
 
