@@ -35,6 +35,7 @@ Public Class FormOpzioni
         Dim x_doc As New XmlDocument()
 
         'Carica l'archivio XML
+        Dim xml_articoli_node_list As XmlNodeList
         Dim xml_articoli_ucc_node_list As XmlNodeList
         Dim xml_articoli_codice_node_list As XmlNodeList
         Dim xml_articoli_descr_node_list As XmlNodeList
@@ -57,6 +58,7 @@ Public Class FormOpzioni
         Dim xml_articoli_ingred11_node_list As XmlNodeList
         Dim xml_articoli_ingred12_node_list As XmlNodeList
 
+        Dim xml_clienti_node_list As XmlNodeList
         Dim xml_clienti_ucc_node_list As XmlNodeList
         Dim xml_clienti_codice_node_list As XmlNodeList
         Dim xml_clienti_descr_node_list As XmlNodeList
@@ -78,6 +80,7 @@ Public Class FormOpzioni
             ' Each field is selected as its own list and records are rebuilt by position. The n-th
             ' codice, descr, prezzo and so on must therefore belong to the same articoli entry,
             ' and an element missing in one entry shifts every later record for that field.
+            xml_articoli_node_list = x_doc.SelectNodes("archivio/articoli")
             xml_articoli_ucc_node_list = x_doc.SelectNodes("archivio/articoli/ucc")
             xml_articoli_codice_node_list = x_doc.SelectNodes("archivio/articoli/codice")
             xml_articoli_descr_node_list = x_doc.SelectNodes("archivio/articoli/descr")
@@ -100,6 +103,7 @@ Public Class FormOpzioni
             xml_articoli_ingred11_node_list = x_doc.SelectNodes("archivio/articoli/ingred11")
             xml_articoli_ingred12_node_list = x_doc.SelectNodes("archivio/articoli/ingred12")
 
+            xml_clienti_node_list = x_doc.SelectNodes("archivio/clienti")
             xml_clienti_ucc_node_list = x_doc.SelectNodes("archivio/clienti/ucc")
             xml_clienti_codice_node_list = x_doc.SelectNodes("archivio/clienti/codice")
             xml_clienti_descr_node_list = x_doc.SelectNodes("archivio/clienti/descr")
@@ -117,7 +121,7 @@ Public Class FormOpzioni
                 Dim drv_product As DataRowView = DirectCast(FormMain.ProductsBindingSource(current_node_index), DataRowView)
                 Dim drv_customer As DataRowView = DirectCast(FormMain.CustomersBindingSource(current_node_index), DataRowView)
 
-                If current_node_index < x_doc.SelectNodes("archivio/articoli").Count Then
+                If current_node_index < xml_articoli_node_list.Count Then
                     drv_product.Item("Code") = xml_articoli_codice_node_list.Item(current_node_index).InnerText
                     drv_product.Item("Name") = xml_articoli_descr_node_list.Item(current_node_index).InnerText
                     ' Non-numeric or empty text becomes 0. CDec parses with the current culture,
@@ -236,7 +240,7 @@ Public Class FormOpzioni
 
                 ' Customer n is paired with product n only through the shared index, and is
                 ' imported whether or not there is a product n.
-                If current_node_index < x_doc.SelectNodes("archivio/clienti").Count Then
+                If current_node_index < xml_clienti_node_list.Count Then
                     drv_customer.Item("Code") = xml_clienti_codice_node_list.Item(current_node_index).InnerText
                     drv_customer.Item("Name") = xml_clienti_descr_node_list.Item(current_node_index).InnerText
                     drv_customer.Item("Address") = xml_clienti_indiriz_node_list.Item(current_node_index).InnerText
