@@ -1,10 +1,3 @@
-#Region " Imports "
-
-Imports System.Threading
-Imports System.Xml.Serialization
-
-#End Region
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,6 @@
 ' STAND-IN FOR THE SCALE: a device that these machines lack. It speaks the protocol as PC_ARC's
-' code defines it (FormMain.4.vb and FormMain.5.vb) on 127.0.0.1 at the port given on its command
-' line; stubs/scale.sh joins a pseudo-terminal to that port for the serial line.
+' code defines it (FormMain.Communication.vb and FormMain.Records.vb) on 127.0.0.1 at the port
+' given on its command line; stubs/scale.sh joins a pseudo-terminal to that port for the serial line.
 '
 '   ScaleStandIn PORT MEMORY-FILE [DECIMALS]
 '

@@ -1,9 +1,4 @@
-Imports System.Data.OleDb
-Imports System.Xml
 Imports System.IO
-Imports System.Drawing.Printing
-Imports PC_ARC.PcArcEnum
-Imports PC_ARC.PcArcManager
 
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form

@@ -1,16 +1,5 @@
-Imports System.IO.Ports
-Imports System.Data.OleDb
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
-
-#Region "Freetext - Variables and Buttons"
-
-#Region "Variables and Declarations"
-
-
-
-#End Region
-
 
     ''' <summary>
     ''' WinForms controls may only be touched on the thread that created them, and SerialPort raises
@@ -38,8 +27,5 @@ Partial Public Class FormMain
     Private Sub DataGrid_CellValueChanged(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles DataGridProducts.CellValueChanged, DataGridCustomers.CellValueChanged, DataGridCategories.CellValueChanged, DataGridFreetext.CellValueChanged
         fileSaved = False
     End Sub
-
-
-#End Region
 
 End Class

@@ -1,6 +1,3 @@
-Imports System.Data.Odbc
-Imports System.IO.Ports
-
 Partial Public Class FormMain
     Inherits System.Windows.Forms.Form
 
