@@ -163,15 +163,15 @@ Public Class FormDescrizioni
         ' Offset of the current row's start in the rebuilt text, counting the Lf between rows.
         Dim CurrIndex As Integer = 0
         For c = 0 To Rows.Length - 1
-            If Rows(c).Length > 60 Then
+            If Rows(c).Length > FormMain.MAX_DESCRIPTION_ROW_LEN Then
                 Dim TmpRows As New List(Of String)
                 Dim TmpLastIndex As Integer = 0
                 ' The strict > means a piece is cut only when text follows it. A 130-character row
                 ' gives pieces 0-59 and 60-119, each followed by a form feed, and keeps the last
                 ' 10; a row of exactly 120 gets one form feed.
-                While Rows(c).Length > (TmpLastIndex + 60)
-                    TmpRows.Add(Rows(c).Substring(TmpLastIndex, 60))
-                    TmpLastIndex += 60
+                While Rows(c).Length > (TmpLastIndex + FormMain.MAX_DESCRIPTION_ROW_LEN)
+                    TmpRows.Add(Rows(c).Substring(TmpLastIndex, FormMain.MAX_DESCRIPTION_ROW_LEN))
+                    TmpLastIndex += FormMain.MAX_DESCRIPTION_ROW_LEN
                     ' Each form feed inserted before the cursor pushes it one place right.
                     If TmpCursor > CurrIndex + TmpLastIndex Then
                         TmpCursor += 1
@@ -199,12 +199,12 @@ Public Class FormDescrizioni
         TxbDescriptions.SelectionLength = TmpLen
         TxbDescriptions.SelectionStart = TmpCursor
         'PnlLegend
-        If NumOldLines > 12 Then
+        If NumOldLines > FormMain.MAX_DESCRIPTION_ROWS_STD Then
             ' Zero-based, so colouring starts at the thirteenth line.
-            Dim TmpInizioGialli As Integer = TxbDescriptions.GetFirstCharIndexFromLine(12)
+            Dim TmpInizioGialli As Integer = TxbDescriptions.GetFirstCharIndexFromLine(FormMain.MAX_DESCRIPTION_ROWS_STD)
             SetLineColors(TmpInizioGialli)
             PnlLegend.Visible = True
-            If NumOldLines > 28 Then
+            If NumOldLines > FormMain.MAX_DESCRIPTION_ROWS_EXP Then
                 ' SetLineColors has already run and shown the box; the old Rtf brings back its own
                 ' colours, and the cursor goes back where it was in that text.
                 TxbDescriptions.Rtf = lastTextDescriptions

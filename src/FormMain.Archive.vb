@@ -102,18 +102,18 @@ Partial Public Class FormMain
 
         ' The five lists run in parallel and are indexed by scale position: 0 com channel, 1
         ' address, 2 scale name, 3 program, 4 expansion. SetTableDecimals reads the program list
-        ' as scaleParameters(3)(currentScale), so this slot order must stay as it is.
-        scaleParameters(2) = listScales
-        scaleParameters(0) = listComchannels
-        scaleParameters(1) = listAddresses
-        scaleParameters(3) = listPrograms
-        scaleParameters(4) = listExpansions
+        ' as scaleParameters(SCALE_PRG)(currentScale), so this slot order must stay as it is.
+        scaleParameters(SCALE_NAME) = listScales
+        scaleParameters(SERIAL) = listComchannels
+        scaleParameters(NETWORK) = listAddresses
+        scaleParameters(SCALE_PRG) = listPrograms
+        scaleParameters(SCALE_EXP) = listExpansions
 
         currentScale = My.Settings.CurrentScale_Local
 
         'carica l'elenco delle bilance visualizzate sulla menustrip
         ScaleToolStrip.Items.Clear()
-        ScaleToolStrip.Items.AddRange(scaleParameters(2).ToArray)
+        ScaleToolStrip.Items.AddRange(scaleParameters(SCALE_NAME).ToArray)
         ' The saved scale index is clamped to the list. For example, a saved 5 with three scales
         ' becomes 0, and a negative value becomes 0. With no scales it is -1, which
         ' SetTableDecimals checks before indexing.
@@ -150,13 +150,13 @@ Partial Public Class FormMain
     ''' </summary>
     Private Sub InitializeList(ByVal table As Integer)
         Select Case table
-            Case 0
+            Case PRODUCT
                 DataSetArchive.Products.Clear()
-            Case 1
+            Case CUSTOMER
                 DataSetArchive.Customers.Clear()
-            Case 2
+            Case CATEGORY
                 DataSetArchive.Categories.Clear()
-            Case 3
+            Case FREETXT
                 DataSetArchive.Freetext.Clear()
         End Select
 
@@ -175,13 +175,13 @@ Partial Public Class FormMain
             file.Position = 0
 
             Select Case table
-                Case 0
+                Case PRODUCT
                     DataSetArchive.Products.ReadXml(file)
-                Case 1
+                Case CUSTOMER
                     DataSetArchive.Customers.ReadXml(file)
-                Case 2
+                Case CATEGORY
                     DataSetArchive.Categories.ReadXml(file)
-                Case 3
+                Case FREETXT
                     DataSetArchive.Freetext.ReadXml(file)
             End Select
             file.Close()
@@ -244,11 +244,11 @@ Partial Public Class FormMain
             ColumnProductUnitWeight.DefaultCellStyle.Format = "N0"
             ColumnProductUnitWeight.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
 
-            ColumnProductCode.MaxInputLength = CATEGORY_SENT
+            ColumnProductCode.MaxInputLength = 10
             ColumnProductName.MaxInputLength = 24
             ColumnProductUnitWeight.MaxInputLength = 3
 
-            ColumnCustomerCode.MaxInputLength = CATEGORY_SENT
+            ColumnCustomerCode.MaxInputLength = 10
             ColumnCustomerName.MaxInputLength = 24
             ColumnCustomerAddress.MaxInputLength = 24
             ColumnCustomerCity.MaxInputLength = 24
@@ -266,7 +266,7 @@ Partial Public Class FormMain
 
         Try
             'imposta le tabelle
-            For i As Integer = 0 To 3
+            For i As Integer = PRODUCT To FREETXT
                 InitializeList(i)
             Next
             filePath = mainPath
@@ -284,7 +284,7 @@ Partial Public Class FormMain
             'imposta i controlli in funzione dell'estensione
             SetExtControls(fileExt)
 
-            currentTable = 0
+            currentTable = PRODUCT
             SelectTable(currentTable)
             Me.Text = " " & APPLICATION_NAME & "  (" & My.Application.Info.Copyright & ")  -  " & fileName & titleExt
 
@@ -333,7 +333,7 @@ Partial Public Class FormMain
                 'imposta i controlli in funzione dell'estensione
                 SetExtControls(fileExt)
 
-                currentTable = 0
+                currentTable = PRODUCT
                 SelectTable(currentTable)
                 Me.Text = " " & APPLICATION_NAME & "  (" & My.Application.Info.Copyright & ")  -  " & fileName & titleExt
 
@@ -401,11 +401,11 @@ Partial Public Class FormMain
             Me.Validate()
 
             Select Case currentTable
-                Case 0
+                Case PRODUCT
                     ProductsBindingSource.EndEdit()
-                Case 1
+                Case CUSTOMER
                     CustomersBindingSource.EndEdit()
-                Case 2
+                Case CATEGORY
                     CategoriesBindingSource.EndEdit()
                 Case Else
                     FreetextBindingSource.EndEdit()
@@ -477,7 +477,7 @@ Partial Public Class FormMain
     ''' so nothing changes and currentTable keeps its previous value.
     ''' </summary>
     Private Sub SelectTable(ByVal table As Integer)
-        If table = 0 Then 'PRODOTTI
+        If table = PRODUCT Then 'PRODOTTI
 
             LblProductsButton.BackColor = Color.DarkGray
             LblCustomersButton.BackColor = Color.DimGray
@@ -512,8 +512,8 @@ Partial Public Class FormMain
 
             Me.ActiveControl = LblProductsButton
 
-            currentTable = 0
-        ElseIf table = 1 Then 'CLIENTI
+            currentTable = PRODUCT
+        ElseIf table = CUSTOMER Then 'CLIENTI
             LblCustomersButton.BackColor = Color.DarkGray
             LblProductsButton.BackColor = Color.DimGray
             LblCategoriesButton.BackColor = Color.DimGray
@@ -546,8 +546,8 @@ Partial Public Class FormMain
 
             Me.ActiveControl = LblCustomersButton
 
-            currentTable = 1
-        ElseIf table = 2 And fileExt = LA688_EXT Then 'CATEGORIE
+            currentTable = CUSTOMER
+        ElseIf table = CATEGORY And fileExt = LA688_EXT Then 'CATEGORIE
             LblCategoriesButton.BackColor = Color.DarkGray
             LblProductsButton.BackColor = Color.DimGray
             LblCustomersButton.BackColor = Color.DimGray
@@ -580,8 +580,8 @@ Partial Public Class FormMain
 
             Me.ActiveControl = LblCategoriesButton
 
-            currentTable = 2
-        ElseIf table = 3 Then 'TESTI LIBERI
+            currentTable = CATEGORY
+        ElseIf table = FREETXT Then 'TESTI LIBERI
             LblFreetextButton.BackColor = Color.DarkGray
             LblProductsButton.BackColor = Color.DimGray
             LblCustomersButton.BackColor = Color.DimGray
@@ -614,7 +614,7 @@ Partial Public Class FormMain
 
             Me.ActiveControl = LblFreetextButton
 
-            currentTable = 3
+            currentTable = FREETXT
         End If
 
         ' The arrow flags are cleared on every call, so scroll acceleration starts again from zero
@@ -639,7 +639,7 @@ Partial Public Class FormMain
                 ColumnProductUnitWeight.DefaultCellStyle.Format = "N" & decimals.ToString
 
                 'Imposta il formato delle decine prezzo solo se interfacciata con la LA-68801
-                If currentScale >= 0 AndAlso scaleParameters(3)(currentScale) = LA68801 Then
+                If currentScale >= 0 AndAlso scaleParameters(SCALE_PRG)(currentScale) = LA68801 Then
                     ColumnProductPrice.DefaultCellStyle.Format = "N" & decimals.ToString
                 End If
             End If
@@ -654,13 +654,13 @@ Partial Public Class FormMain
         Dim indexId As TextBox
 
         Select Case currentTable
-            Case 0
+            Case PRODUCT
                 indexId = TxbIdProduct
                 bindingSrc = ProductsBindingSource
-            Case 1
+            Case CUSTOMER
                 indexId = TxbIdCustomer
                 bindingSrc = CustomersBindingSource
-            Case 2
+            Case CATEGORY
                 indexId = TxbIdCategory
                 bindingSrc = CategoriesBindingSource
             Case Else
@@ -670,8 +670,8 @@ Partial Public Class FormMain
 
         ' Each call while an arrow flag is set raises the counter, and the move rate speeds up
         ' with it. Above 300 the row moves on every call, above 200 on every 2nd, above 100 on
-        ' every 5th, and above CATEGORY_GOT on every 8th. At or below CATEGORY_GOT it does not
-        ' move. For example, calls 101 to 200 move the row 20 times.
+        ' every 5th, and above 20 on every 8th. At or below 20 it does not move. For example,
+        ' calls 101 to 200 move the row 20 times.
         If upPressed = False And downPressed = False Then
             countUpDownPressed = 0
         Else
@@ -686,7 +686,7 @@ Partial Public Class FormMain
                 If countUpDownPressed Mod 5 = 0 Then
                     scroll = True
                 End If
-            ElseIf countUpDownPressed > CATEGORY_GOT Then
+            ElseIf countUpDownPressed > 20 Then
                 If countUpDownPressed Mod 8 = 0 Then
                     scroll = True
                 End If

@@ -149,16 +149,16 @@ Partial Public Class FormMain
         Dim FirstControl As Panel = sender
         Select Case True
             Case FirstControl Is BtnSearchProduct
-                FormSearch.table = 0
+                FormSearch.table = PRODUCT
                 ' The search form takes a one-based record position and returns one.
                 FormSearch.id = ProductsBindingSource.Position + 1
                 ItemTableLayout = TlpProducts
             Case FirstControl Is BtnSearchCustomer
-                FormSearch.table = 1
+                FormSearch.table = CUSTOMER
                 FormSearch.id = CustomersBindingSource.Position + 1
                 ItemTableLayout = TlpCustomers
             Case Else
-                FormSearch.table = 2
+                FormSearch.table = CATEGORY
                 FormSearch.id = CategoriesBindingSource.Position + 1
                 ItemTableLayout = TlpCategories
         End Select
@@ -178,13 +178,13 @@ Partial Public Class FormMain
         ' A value of 0 or less means nothing was chosen. Otherwise it is turned back into a
         ' zero-based position.
         If returnId > 0 Then
-            If FormSearch.table = 0 Then
+            If FormSearch.table = PRODUCT Then
                 ProductsBindingSource.Position = returnId - 1
                 DataGridProducts.CurrentRow.Selected = True
-            ElseIf FormSearch.table = 1 Then
+            ElseIf FormSearch.table = CUSTOMER Then
                 CustomersBindingSource.Position = returnId - 1
                 DataGridCustomers.CurrentRow.Selected = True
-            ElseIf FormSearch.table = 2 Then
+            ElseIf FormSearch.table = CATEGORY Then
                 CategoriesBindingSource.Position = returnId - 1
                 DataGridCategories.CurrentRow.Selected = True
             End If
@@ -211,11 +211,11 @@ Partial Public Class FormMain
         Select Case currentTable
             ' currentTable values 0 to 2 are products, customers and categories. Any other value
             ' means free texts.
-            Case 0
+            Case PRODUCT
                 DataGridProducts.SelectAll()
-            Case 1
+            Case CUSTOMER
                 DataGridCustomers.SelectAll()
-            Case 2
+            Case CATEGORY
                 DataGridCategories.SelectAll()
             Case Else
                 DataGridFreetext.SelectAll()
@@ -229,16 +229,16 @@ Partial Public Class FormMain
         'o la prosegue se siamo in connessione (status>2), 
         'eventualmente disabilita la data transfer in corso per raggiungimento timeOut
         If currentScale >= 0 Then
-            If status <= 2 Then ' stato di offline oppure periferica connessa
+            If status <= CONNECTED Then ' stato di offline oppure periferica connessa
                 ' When the countdown runs out, an identification frame is sent and the state falls
                 ' back to searching. A valid N reply sets status 2 again.
                 If verifyTimeout <= 0 Then
                     ' Identification frames carry no checksum.
-                    Send("N", False)
-                    status = 0
+                    Send(CMD_VERIFY, False)
+                    status = DISCONNECTED
                     If LblConnectionStatus.Text <> "Ricerca periferica in corso..." Then
                         LblConnectionStatus.Text = "Ricerca periferica in corso..."
-                        If connectionMode = 1 Then
+                        If connectionMode = NETWORK Then
                             PicConnectionStatus.Image = My.Resources.RadarGray
                         Else
                             PicConnectionStatus.Image = My.Resources.ReelGray
@@ -248,7 +248,7 @@ Partial Public Class FormMain
                 Else
                     verifyTimeout -= 1
                 End If
-                If status = 2 AndAlso LblConnectionStatus.Text <> "Periferica connessa..." Then
+                If status = CONNECTED AndAlso LblConnectionStatus.Text <> "Periferica connessa..." Then
                     LblConnectionStatus.Text = "Periferica connessa..."
                     PicConnectionStatus.Image = My.Resources.SyncGray
                     PicConnectionStatus.Image.InitializeLifetimeService()
@@ -258,11 +258,11 @@ Partial Public Class FormMain
                 If verifyTimeout <= 0 Then
                     ' In a waiting status the countdown reaching zero means no reply came, so the
                     ' last record is sent or requested again.
-                    If status = 3 Or status = 5 Then
+                    If status = PRODUCT_SENDING Or status = DESCRIPTION_SENDING Then
                         WriteProduct(idForTimeOut)
-                    ElseIf status = 7 Then
+                    ElseIf status = CUSTOMER_SENDING Then
                         WriteCustomer(idForTimeOut)
-                    ElseIf status = 9 Then
+                    ElseIf status = CATEGORY_SENDING Then
                         WriteCategory(idForTimeOut)
                     ElseIf status = FREETXT_SENDING Then
                         WriteFreetext(idForTimeOut)
@@ -274,9 +274,9 @@ Partial Public Class FormMain
                         GetCategory(idForTimeOut)
                     ElseIf status = FREETXT_GETTING Then
                         GetFreetext(idForTimeOut)
-                    ElseIf status = 4 Or status = 6 Or status = CATEGORY_SENT Or status = 8 _
-Or status = PRODUCT_GOT Or status = 16 Or status = CATEGORY_GOT Or status = CUSTOMER_GOT _
-Or status = FREETXT_GOT Or status = FREETXT_GOT Then
+                    ElseIf status = PRODUCT_SENT Or status = DESCRIPTION_SENT Or status = CATEGORY_SENT Or status = CUSTOMER_SENT _
+Or status = PRODUCT_GOT Or status = DESCRIPTION_GOT Or status = CATEGORY_GOT Or status = CUSTOMER_GOT _
+Or status = FREETXT_SENT Or status = FREETXT_GOT Then
                         ' In these statuses the last reply was handled but nothing followed within
                         ' the timeout, so the transfer ends.
                         DisableDataTransfer()
@@ -287,10 +287,10 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
             End If
         Else
             ' With no device selected, no frame is sent and the state stays at searching.
-            status = 0
+            status = DISCONNECTED
             If LblConnectionStatus.Text <> "Selezionare una periferica..." Then
                 LblConnectionStatus.Text = "Selezionare una periferica..."
-                If connectionMode = 1 Then
+                If connectionMode = NETWORK Then
                     PicConnectionStatus.Image = My.Resources.RadarGray
                 Else
                     PicConnectionStatus.Image = My.Resources.ReelGray
@@ -309,33 +309,33 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
             data = SetSendingChars(data) 'trasforma i caratteri illeggibili dalle periferiche 
             If addChecksum Then
                 Dim checkSumStr As String = CheckSum(data)
-                data = data & Chr(3) & checkSumStr
+                data = data & ETX & checkSumStr
             End If
             ' Frame layout is STX, data, optional ETX with checksum, then EOT. "N" without
             ' checksum becomes Chr(2) & "N" & Chr(4).
-            txBuffer = Chr(2) & data & Chr(4)
-            If connectionMode = 1 Then
-                If My.Computer.Network.IsAvailable And scaleParameters(1) IsNot Nothing Then
-                    address = scaleParameters(1)(currentScale)
+            txBuffer = STX & data & EOT
+            If connectionMode = NETWORK Then
+                If My.Computer.Network.IsAvailable And scaleParameters(NETWORK) IsNot Nothing Then
+                    address = scaleParameters(NETWORK)(currentScale)
                     ScaleToolStrip.ToolTipText = "Indirizzo IP: " & address
                     'disconnette eventuali connessioni ad altri indirizzi
-                    If address <> NetworkPort.CurrentAddress AndAlso NetworkPort.Status > 0 Then
+                    If address <> NetworkPort.CurrentAddress AndAlso NetworkPort.Status > DISCONNECTED Then
                         NetworkPort.Disconnect()
                     End If
-                    If NetworkPort.Status = 0 Then
-                        NetworkPort.Connect(address, tcpPort, 0)
+                    If NetworkPort.Status = DISCONNECTED Then
+                        NetworkPort.Connect(address, tcpPort, TCP)
                     End If
                     NetworkPort.Write(txBuffer)
                 End If
             Else
-                If connectionMode = 0 And scaleParameters(0) IsNot Nothing Then
-                    comPort = scaleParameters(0)(currentScale)
+                If connectionMode = SERIAL And scaleParameters(SERIAL) IsNot Nothing Then
+                    comPort = scaleParameters(SERIAL)(currentScale)
                     ScaleToolStrip.ToolTipText = "Porta di comunicazione: " & comPort
                 End If
-                If SerialPort.CurrentPort <> comPort AndAlso SerialPort.Status > 0 Then
+                If SerialPort.CurrentPort <> comPort AndAlso SerialPort.Status > DISCONNECTED Then
                     SerialPort.Disconnect()
                 End If
-                If SerialPort.Status = 0 Then
+                If SerialPort.Status = DISCONNECTED Then
                     ' The serial line is reopened when the COM port changed, and always opens at
                     ' 9600 baud, 8 data bits, no parity, one stop bit.
                     SerialPort.Connect(comPort, 9600, Parity.None, 8, StopBits.One)
@@ -345,10 +345,10 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
         End If
         ' verifyTimeout counts timer ticks, not milliseconds. With a 100 ms interval it is 100
         ' ticks (10 s) while connected and idle, and 10 ticks (1 s) otherwise.
-        If status = 2 Then
-            verifyTimeout = 10000 / TimerApplication.Interval
+        If status = CONNECTED Then
+            verifyTimeout = VERIFY_INTERVAL / TimerApplication.Interval
         Else
-            verifyTimeout = 10000 / TimerApplication.Interval / 10 ' ogni 1000 ms
+            verifyTimeout = VERIFY_INTERVAL / TimerApplication.Interval / 10 ' ogni 1000 ms
         End If
     End Sub
     Private Function SetSendingChars(ByVal data As String) As String
@@ -410,73 +410,73 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
             rxBuffer += data.Chars(index)
         Next
         ' Bytes before STX cannot start a frame and are thrown away.
-        Do While rxBuffer.Length > 0 AndAlso rxBuffer.Chars(0) <> Chr(2)
+        Do While rxBuffer.Length > 0 AndAlso rxBuffer.Chars(0) <> STX
             rxBuffer = rxBuffer.Remove(0, 1)
         Loop
 
         ' length is the frame size up to and including EOT. It is 0 while EOT has not arrived, so
         ' nothing is removed at the end and the partial frame waits for more data.
-        length = rxBuffer.IndexOf(Chr(4)) + 1 'cerca EOT in length
+        length = rxBuffer.IndexOf(EOT) + 1 'cerca EOT in length
         ' The buffer starts with STX here, so a length of 2 is an empty STX EOT frame, which is
         ' only discarded.
         If length > 2 Then
             Dim RxBufferTemp As String = rxBuffer.Substring(0, length)
-            If RxBufferTemp.Contains(Chr(6)) Then
+            If RxBufferTemp.Contains(ACK) Then
                 'conferma ricezione record, invia il successivo
-                If DataTransfer And (RxBufferTemp.Chars(1) = "W" And length > 7) Then
+                If DataTransfer And (RxBufferTemp.Chars(1) = CMD_WRITE And length > 7) Then
                     Dim recordCounter As Integer = CInt(RxBufferTemp.Substring(3, 3))
-                    If RxBufferTemp.Chars(2) = "A" Then
-                        status = 4
+                    If RxBufferTemp.Chars(2) = CMD_PRODUCT Then
+                        status = PRODUCT_SENT
                         If descriptionsEnabled Then
                             WriteDescription(recordCounter, 0)
                         Else
                             WriteProduct(recordCounter + 1)
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = "D" And length > 9 Then
+                    ElseIf RxBufferTemp.Chars(2) = CMD_DESCRIPTION And length > 9 Then
                         If RxBufferTemp.Chars(6) = "T" Then
                             ' The device echoes the row number WriteDescription sent, which is one
                             ' above the zero-based index, so it is also the index of the next row.
                             ' Row index 0 goes out as "01", and an ack with "01" sends index 1
                             ' next. At maxDescriptionRows the next product follows.
                             Dim rowCounter As Integer = CInt(RxBufferTemp.Substring(7, 2))
-                            status = 6
+                            status = DESCRIPTION_SENT
                             If rowCounter < maxDescriptionRows Then
                                 WriteDescription(recordCounter, rowCounter)
                             Else
                                 WriteProduct(recordCounter + 1)
                             End If
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = "C" Then
-                        status = 8
+                    ElseIf RxBufferTemp.Chars(2) = CMD_CUSTOMER Then
+                        status = CUSTOMER_SENT
                         WriteCustomer(recordCounter + 1)
-                    ElseIf RxBufferTemp.Chars(2) = "G" Then
+                    ElseIf RxBufferTemp.Chars(2) = CMD_CATEGORY Then
                         status = CATEGORY_SENT
                         WriteCategory(recordCounter + 1)
-                    ElseIf RxBufferTemp.Chars(2) = "T" Then
-                        status = 12
+                    ElseIf RxBufferTemp.Chars(2) = CMD_FREETXT Then
+                        status = FREETXT_SENT
                         WriteFreetext(recordCounter + 1)
                     End If
                 End If
-            ElseIf RxBufferTemp.Contains(Chr(21)) Then
+            ElseIf RxBufferTemp.Contains(NAK) Then
                 'record non accettato, ripete l'invio o la richiesta
-                If DataTransfer And RxBufferTemp.Chars(1) = "W" Then
+                If DataTransfer And RxBufferTemp.Chars(1) = CMD_WRITE Then
                     ' On NAK the matching acknowledged status is set, and the record kept in
                     ' idForTimeOut is sent or requested again. The Write or Get call then sets the
                     ' waiting status once more.
-                    If status = 3 Or status = 5 Then
-                        status = 4
+                    If status = PRODUCT_SENDING Or status = DESCRIPTION_SENDING Then
+                        status = PRODUCT_SENT
                         WriteProduct(idForTimeOut)
-                    ElseIf status = 7 Then
-                        status = 8
+                    ElseIf status = CUSTOMER_SENDING Then
+                        status = CUSTOMER_SENT
                         WriteCustomer(idForTimeOut)
-                    ElseIf status = 9 Then
+                    ElseIf status = CATEGORY_SENDING Then
                         status = CATEGORY_SENT
                         WriteCategory(idForTimeOut)
                     ElseIf status = FREETXT_SENDING Then
-                        status = 12
+                        status = FREETXT_SENT
                         WriteFreetext(idForTimeOut)
                     End If
-                ElseIf DataTransfer And RxBufferTemp.Chars(1) = "R" Then
+                ElseIf DataTransfer And RxBufferTemp.Chars(1) = CMD_READ Then
                     If status = PRODUCT_GETTING Or status = DESCRIPTION_GETTING Then
                         status = PRODUCT_GOT
                         GetProduct(idForTimeOut)
@@ -491,11 +491,11 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
                         GetFreetext(idForTimeOut)
                     End If
                 End If
-            ElseIf DataTransfer And RxBufferTemp.Chars(1) = "R" Then
+            ElseIf DataTransfer And RxBufferTemp.Chars(1) = CMD_READ Then
                 'recupero ID e poi estrazione dei dati  per prodotto, descrizioni, per clienti, categorie e note libere
                 If RxBufferTemp.Substring(RxBufferTemp.Length - 3, 2) = CheckSum(RxBufferTemp.Substring(1, RxBufferTemp.Length - 5)) Then
                     Dim recordCounter As Integer = CInt(RxBufferTemp.Substring(3, 3))
-                    If RxBufferTemp.Chars(2) = "A" Then 'prodotto
+                    If RxBufferTemp.Chars(2) = CMD_PRODUCT Then 'prodotto
                         status = PRODUCT_GOT
                         ' The payload starts at the three-digit ID and stops before ETX. length -
                         ' 7 leaves out STX, command, table letter, ETX, the two checksum chars and
@@ -511,8 +511,8 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
                             ' moving on.
                             GetProduct(recordCounter)
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = "D" Then ' descrizione
-                        status = 16
+                    ElseIf RxBufferTemp.Chars(2) = CMD_DESCRIPTION Then ' descrizione
+                        status = DESCRIPTION_GOT
                         Dim rowCounter As Integer = CInt(RxBufferTemp.Substring(7, 2))
                         If SetDescription(RxBufferTemp.Substring(3, length - 7)) Then
                             If rowCounter < maxDescriptionRows Then
@@ -523,34 +523,34 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
                         Else
                             GetDescription(recordCounter, rowCounter - 1)
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = "C" Then ' cliente
+                    ElseIf RxBufferTemp.Chars(2) = CMD_CUSTOMER Then ' cliente
                         status = CUSTOMER_GOT
                         ' The counter moves on only when the record was stored. Otherwise the same
                         ' record is requested again. Categories and free texts follow the same
                         ' rule.
                         If SetCustomer(RxBufferTemp.Substring(3, length - 7)) Then recordCounter += 1
                         GetCustomer(recordCounter)
-                    ElseIf RxBufferTemp.Chars(2) = "G" Then ' categoria
+                    ElseIf RxBufferTemp.Chars(2) = CMD_CATEGORY Then ' categoria
                         status = CATEGORY_GOT
                         If SetCategory(RxBufferTemp.Substring(3, length - 7)) Then recordCounter += 1
                         GetCategory(recordCounter)
-                    ElseIf RxBufferTemp.Chars(2) = "T" Then ' nota libera
+                    ElseIf RxBufferTemp.Chars(2) = CMD_FREETXT Then ' nota libera
                         status = FREETXT_GOT
                         If SetFreetext(RxBufferTemp.Substring(3, length - 7)) Then recordCounter += 1
                         GetFreetext(recordCounter)
                     End If
                 End If
                 ' Every read reply, valid or not, restarts the one-second wait.
-                verifyTimeout = 10000 / TimerApplication.Interval / 10
-            ElseIf RxBufferTemp.Chars(1) = "N" Then
+                verifyTimeout = VERIFY_INTERVAL / TimerApplication.Interval / 10
+            ElseIf RxBufferTemp.Chars(1) = CMD_VERIFY Then
                 ' risposta all'identificazione periferica
                 If RxBufferTemp.Substring(RxBufferTemp.Length - 3, 2) = CheckSum(RxBufferTemp.Substring(1, RxBufferTemp.Length - 5)) Then
-                    status = 2
+                    status = CONNECTED
                     ' The seven chars from position 3 are the weight field, and its decimal count
                     ' sets the table decimals.
                     SetTableDecimals(SetCurrentDecimals(RxBufferTemp.Substring(3, 7)))
                 Else
-                    status = 0
+                    status = DISCONNECTED
                 End If
             End If
         End If
@@ -580,7 +580,7 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
             idRecord += 1
         End While
         If idRecord <= ProductsBindingSource.Count Then
-            Dim command As String = "WA"
+            Dim command As String = CMD_WRITE & CMD_PRODUCT
             Dim cells As DataRowView = CType(ProductsBindingSource(idRecord - 1), DataRowView)
             ' The ID is zero-padded to three digits because acks and replies are parsed with
             ' Substring(3, 3). ID 7 goes out as "007".
@@ -607,7 +607,7 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
 
             ' status is set before Send because Send chooses the reply timeout from it. Any status
             ' other than 2 gets the short one-second wait.
-            status = 3
+            status = PRODUCT_SENDING
             Send(command, True)
             FormTrasmissione.TextRecord = "Prodotto  " & cells("ID").ToString.PadLeft(3, "0"c) & "  " & cells("Name").ToString & "  (dati)   trasmissione"
             FormTrasmissione.SubRecordCounter = 0
@@ -627,7 +627,7 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
     End Sub
     Private Sub WriteDescription(ByVal idProduct As Integer, ByVal descriptionRow As Integer)
         'prepara per l'invio della sincronizzazione descrizioni prodotti per riga
-        Dim command As String = "WD"
+        Dim command As String = CMD_WRITE & CMD_DESCRIPTION
         ' idProduct is one-based and is not checked for selection, since it is the product just
         ' acknowledged.
         Dim cells As DataRowView = CType(ProductsBindingSource(idProduct - 1), DataRowView)
@@ -637,7 +637,7 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
         Dim descriptions As String() = cells("Descriptions").ToString.Replace(vbCrLf, vbLf).Replace(vbFormFeed, vbLf).Split(vbLf)
         ' A row index past the last line sends the row number with empty text.
         If descriptions.Length > descriptionRow Then command += descriptions(descriptionRow).Replace(vbLf, String.Empty)
-        status = 5
+        status = DESCRIPTION_SENDING
         Send(command, True)
         Dim tempStr As String = FormTrasmissione.TextRecord
         ' Relies on TextRecord containing "  (", as set by WriteProduct. The text from there on is
@@ -657,7 +657,7 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
         End While
         If idRecord <= CustomersBindingSource.Count Then
             ' Same frame layout as products: three-digit ID first, then tab-ended text fields.
-            Dim command As String = "WC"
+            Dim command As String = CMD_WRITE & CMD_CUSTOMER
             Dim cells As DataRowView = CType(CustomersBindingSource(idRecord - 1), DataRowView)
             command += cells("ID").ToString.PadLeft(3, "0"c) & vbTab
             command += cells("Code").ToString & vbTab
@@ -665,7 +665,7 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
             command += cells("Address").ToString & vbTab
             command += cells("City").ToString & vbTab
             command += cells("Iva").ToString & vbTab
-            status = 7
+            status = CUSTOMER_SENDING
             Send(command, True)
             FormTrasmissione.TextRecord = "Cliente  " & cells("ID").ToString.PadLeft(3, "0"c) & "  " & cells("Name").ToString & "  (dati)   trasmissione"
             FormTrasmissione.SubRecordCounter = 0
@@ -690,11 +690,11 @@ Or status = FREETXT_GOT Or status = FREETXT_GOT Then
         End While
         If idRecord <= CategoriesBindingSource.Count Then
             ' Same layout with only ID and name.
-            Dim command As String = "WG"
+            Dim command As String = CMD_WRITE & CMD_CATEGORY
             Dim cells As DataRowView = CType(CategoriesBindingSource(idRecord - 1), DataRowView)
             command += cells("ID").ToString.PadLeft(3, "0"c) & vbTab
             command += cells("Name").ToString & vbTab
-            status = 9
+            status = CATEGORY_SENDING
             Send(command, True)
             FormTrasmissione.TextRecord = "Categoria  " & cells("ID").ToString.PadLeft(3, "0"c) & "  " & cells("Name").ToString & "  (dati)   trasmissione"
             FormTrasmissione.SubRecordCounter = 0

@@ -1313,7 +1313,7 @@ Partial Class FormMain
         DataGridViewCellStyle24.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle24.BackColor = System.Drawing.Color.LightSteelBlue
         DataGridViewCellStyle24.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        DataGridViewCellStyle24.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), MAX_DESCRIPTION_ROW_LEN)
+        DataGridViewCellStyle24.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(60, Byte), Integer))
         DataGridViewCellStyle24.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(49, Byte), Integer), CType(CType(106, Byte), Integer), CType(CType(197, Byte), Integer))
         DataGridViewCellStyle24.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle24.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
@@ -1390,11 +1390,11 @@ Partial Class FormMain
         Me.ColumnProductTare.DefaultCellStyle = DataGridViewCellStyle29
         Me.ColumnProductTare.HeaderText = "Tara"
         Me.ColumnProductTare.MaxInputLength = 7
-        Me.ColumnProductTare.MinimumWidth = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductTare.MinimumWidth = 60
         Me.ColumnProductTare.Name = "ColumnProductTare"
         Me.ColumnProductTare.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ColumnProductTare.ToolTipText = "Tara associata"
-        Me.ColumnProductTare.Width = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductTare.Width = 60
         '
         'ColumnProductPrice
         '
@@ -1405,11 +1405,11 @@ Partial Class FormMain
         Me.ColumnProductPrice.DefaultCellStyle = DataGridViewCellStyle30
         Me.ColumnProductPrice.HeaderText = "Prezzo"
         Me.ColumnProductPrice.MaxInputLength = 6
-        Me.ColumnProductPrice.MinimumWidth = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductPrice.MinimumWidth = 60
         Me.ColumnProductPrice.Name = "ColumnProductPrice"
         Me.ColumnProductPrice.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ColumnProductPrice.ToolTipText = "Prezzo prodotto"
-        Me.ColumnProductPrice.Width = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductPrice.Width = 60
         '
         'ColumnProductExpiry
         '
@@ -1420,11 +1420,11 @@ Partial Class FormMain
         Me.ColumnProductExpiry.DefaultCellStyle = DataGridViewCellStyle1
         Me.ColumnProductExpiry.HeaderText = "Scadenza"
         Me.ColumnProductExpiry.MaxInputLength = 4
-        Me.ColumnProductExpiry.MinimumWidth = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductExpiry.MinimumWidth = 60
         Me.ColumnProductExpiry.Name = "ColumnProductExpiry"
         Me.ColumnProductExpiry.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ColumnProductExpiry.ToolTipText = "Giorni validità prodotto"
-        Me.ColumnProductExpiry.Width = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductExpiry.Width = 60
         '
         'ColumnProductPerUnit
         '
@@ -1435,11 +1435,11 @@ Partial Class FormMain
         Me.ColumnProductPerUnit.HeaderText = "Tipo"
         Me.ColumnProductPerUnit.Items.AddRange(New Object() {"Peso", "Corpo"})
         Me.ColumnProductPerUnit.MaxDropDownItems = 2
-        Me.ColumnProductPerUnit.MinimumWidth = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductPerUnit.MinimumWidth = 60
         Me.ColumnProductPerUnit.Name = "ColumnProductPerUnit"
         Me.ColumnProductPerUnit.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.ColumnProductPerUnit.ToolTipText = "Tipo di vendita a peso o a corpo"
-        Me.ColumnProductPerUnit.Width = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductPerUnit.Width = 60
         '
         'ColumnProductUnitWeight
         '
@@ -1449,11 +1449,11 @@ Partial Class FormMain
         Me.ColumnProductUnitWeight.DefaultCellStyle = DataGridViewCellStyle3
         Me.ColumnProductUnitWeight.HeaderText = "Netto ( e )"
         Me.ColumnProductUnitWeight.MaxInputLength = 7
-        Me.ColumnProductUnitWeight.MinimumWidth = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductUnitWeight.MinimumWidth = 60
         Me.ColumnProductUnitWeight.Name = "ColumnProductUnitWeight"
         Me.ColumnProductUnitWeight.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.ColumnProductUnitWeight.ToolTipText = "Peso nominale per vendita a corpo"
-        Me.ColumnProductUnitWeight.Width = MAX_DESCRIPTION_ROW_LEN
+        Me.ColumnProductUnitWeight.Width = 60
         '
         'ColumnProductEan
         '
@@ -1606,7 +1606,7 @@ Partial Class FormMain
         Me.LblDescriptionsEnabled.ForeColor = System.Drawing.Color.FromArgb(CType(CType(85, Byte), Integer), CType(CType(85, Byte), Integer), CType(CType(85, Byte), Integer))
         Me.LblDescriptionsEnabled.Location = New System.Drawing.Point(514, 4)
         Me.LblDescriptionsEnabled.Name = "LblDescriptionsEnabled"
-        Me.LblDescriptionsEnabled.Size = New System.Drawing.Size(205, CATEGORY_GETTING)
+        Me.LblDescriptionsEnabled.Size = New System.Drawing.Size(205, 19)
         Me.LblDescriptionsEnabled.TabIndex = 4
         Me.LblDescriptionsEnabled.Text = "Abilita Descrizioni Aggiuntive"
         Me.LblDescriptionsEnabled.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -1630,7 +1630,7 @@ Partial Class FormMain
         Me.TxbIdProduct.Location = New System.Drawing.Point(29, 5)
         Me.TxbIdProduct.MaxLength = 3
         Me.TxbIdProduct.Name = "TxbIdProduct"
-        Me.TxbIdProduct.Size = New System.Drawing.Size(35, DESCRIPTION_GETTING)
+        Me.TxbIdProduct.Size = New System.Drawing.Size(35, 15)
         Me.TxbIdProduct.TabIndex = 1
         Me.TxbIdProduct.Text = "001"
         Me.TxbIdProduct.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1846,7 +1846,7 @@ Partial Class FormMain
         Me.TxbIdCustomer.Location = New System.Drawing.Point(29, 5)
         Me.TxbIdCustomer.MaxLength = 3
         Me.TxbIdCustomer.Name = "TxbIdCustomer"
-        Me.TxbIdCustomer.Size = New System.Drawing.Size(35, DESCRIPTION_GETTING)
+        Me.TxbIdCustomer.Size = New System.Drawing.Size(35, 15)
         Me.TxbIdCustomer.TabIndex = 2
         Me.TxbIdCustomer.Text = "001"
         Me.TxbIdCustomer.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -1927,7 +1927,7 @@ Partial Class FormMain
         DataGridViewCellStyle16.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle16.BackColor = System.Drawing.Color.FromArgb(CType(CType(210, Byte), Integer), CType(CType(209, Byte), Integer), CType(CType(181, Byte), Integer))
         DataGridViewCellStyle16.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        DataGridViewCellStyle16.ForeColor = System.Drawing.Color.FromArgb(CType(CType(81, Byte), Integer), CType(CType(40, Byte), Integer), FREETXT_SENDING)
+        DataGridViewCellStyle16.ForeColor = System.Drawing.Color.FromArgb(CType(CType(81, Byte), Integer), CType(CType(40, Byte), Integer), CType(CType(11, Byte), Integer))
         DataGridViewCellStyle16.SelectionBackColor = System.Drawing.Color.Peru
         DataGridViewCellStyle16.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle16.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
@@ -1942,7 +1942,7 @@ Partial Class FormMain
         DataGridViewCellStyle17.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle17.BackColor = System.Drawing.Color.FromArgb(CType(CType(210, Byte), Integer), CType(CType(209, Byte), Integer), CType(CType(181, Byte), Integer))
         DataGridViewCellStyle17.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        DataGridViewCellStyle17.ForeColor = System.Drawing.Color.FromArgb(CType(CType(81, Byte), Integer), CType(CType(40, Byte), Integer), FREETXT_SENDING)
+        DataGridViewCellStyle17.ForeColor = System.Drawing.Color.FromArgb(CType(CType(81, Byte), Integer), CType(CType(40, Byte), Integer), CType(CType(11, Byte), Integer))
         DataGridViewCellStyle17.SelectionBackColor = System.Drawing.Color.Peru
         DataGridViewCellStyle17.SelectionForeColor = System.Drawing.Color.White
         DataGridViewCellStyle17.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
@@ -2018,7 +2018,7 @@ Partial Class FormMain
         Me.TxbIdCategory.Location = New System.Drawing.Point(29, 5)
         Me.TxbIdCategory.MaxLength = 2
         Me.TxbIdCategory.Name = "TxbIdCategory"
-        Me.TxbIdCategory.Size = New System.Drawing.Size(35, DESCRIPTION_GETTING)
+        Me.TxbIdCategory.Size = New System.Drawing.Size(35, 15)
         Me.TxbIdCategory.TabIndex = 2
         Me.TxbIdCategory.Text = "001"
         Me.TxbIdCategory.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
@@ -2189,7 +2189,7 @@ Partial Class FormMain
         Me.TxbIdFreetext.Location = New System.Drawing.Point(29, 5)
         Me.TxbIdFreetext.MaxLength = 2
         Me.TxbIdFreetext.Name = "TxbIdFreetext"
-        Me.TxbIdFreetext.Size = New System.Drawing.Size(35, DESCRIPTION_GETTING)
+        Me.TxbIdFreetext.Size = New System.Drawing.Size(35, 15)
         Me.TxbIdFreetext.TabIndex = 2
         Me.TxbIdFreetext.Text = "001"
         Me.TxbIdFreetext.TextAlign = System.Windows.Forms.HorizontalAlignment.Center

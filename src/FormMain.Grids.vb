@@ -68,11 +68,11 @@ Partial Public Class FormMain
             ' Table 0 is products, 1 customers and 2 categories; any other value selects free
             ' text.
             Select Case table
-                Case 0
+                Case PRODUCT
                     grid = DataGridProducts
-                Case 1
+                Case CUSTOMER
                     grid = DataGridCustomers
-                Case 2
+                Case CATEGORY
                     grid = DataGridCategories
             End Select
 
@@ -193,11 +193,11 @@ Partial Public Class FormMain
         Try
             Dim grid As DataGridView = DataGridFreetext
             Select Case table
-                Case 0
+                Case PRODUCT
                     grid = DataGridProducts
-                Case 1
+                Case CUSTOMER
                     grid = DataGridCustomers
-                Case 2
+                Case CATEGORY
                     grid = DataGridCategories
             End Select
 
@@ -269,11 +269,11 @@ Partial Public Class FormMain
         Try
             Dim grid As DataGridView = DataGridFreetext
             Select Case table
-                Case 0
+                Case PRODUCT
                     grid = DataGridProducts
-                Case 1
+                Case CUSTOMER
                     grid = DataGridCustomers
-                Case 2
+                Case CATEGORY
                     grid = DataGridCategories
             End Select
 
@@ -397,7 +397,7 @@ Partial Public Class FormMain
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event arguments</param>
     Private Sub LblProductsButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblProductsButton.Click
-        SelectTable(0)
+        SelectTable(PRODUCT)
     End Sub
 
     ''' <summary>
@@ -406,7 +406,7 @@ Partial Public Class FormMain
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event arguments</param>
     Private Sub LblCustomersButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblCustomersButton.Click
-        SelectTable(1)
+        SelectTable(CUSTOMER)
     End Sub
 
     ''' <summary>
@@ -415,7 +415,7 @@ Partial Public Class FormMain
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event arguments</param>
     Private Sub LblCategoriesButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblCategoriesButton.Click
-        SelectTable(2)
+        SelectTable(CATEGORY)
     End Sub
 
     ''' <summary>
@@ -424,7 +424,7 @@ Partial Public Class FormMain
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event arguments</param>
     Private Sub LblFreetextButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblFreetextButton.Click
-        SelectTable(3)
+        SelectTable(FREETXT)
     End Sub
 
 #End Region
@@ -610,14 +610,14 @@ Partial Public Class FormMain
         ' F5 to F8 select tables 0 to 3. A matched key returns False, the function's default. A
         ' key for the table already shown goes on to the base class.
         Select Case True
-            Case keyPressed = Keys.F5 AndAlso currentTable <> 0
-                SelectTable(0)
-            Case keyPressed = Keys.F6 AndAlso currentTable <> 1
-                SelectTable(1)
-            Case keyPressed = Keys.F7 AndAlso currentTable <> 2
-                SelectTable(2)
-            Case keyPressed = Keys.F8 AndAlso currentTable <> 3
-                SelectTable(3)
+            Case keyPressed = Keys.F5 AndAlso currentTable <> PRODUCT
+                SelectTable(PRODUCT)
+            Case keyPressed = Keys.F6 AndAlso currentTable <> CUSTOMER
+                SelectTable(CUSTOMER)
+            Case keyPressed = Keys.F7 AndAlso currentTable <> CATEGORY
+                SelectTable(CATEGORY)
+            Case keyPressed = Keys.F8 AndAlso currentTable <> FREETXT
+                SelectTable(FREETXT)
             Case Else
                 ProcessCmdKey = MyBase.ProcessCmdKey(msg, keyPressed)
         End Select

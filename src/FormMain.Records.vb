@@ -10,7 +10,7 @@ Partial Public Class FormMain
         End While
 
         If (idRecord <= FreetextBindingSource.Count) Then
-            Dim record As String = "WT"
+            Dim record As String = CMD_WRITE & CMD_FREETXT
             Dim row As DataRowView = FreetextBindingSource.Item(idRecord - 1)
 
             ' The id is padded to at least 3 digits. PadLeft never truncates, so ids above 999 are
@@ -57,7 +57,7 @@ Partial Public Class FormMain
         If (idRecord <= ProductsBindingSource.Count) Then
             ' The request is "RA" plus the 3-digit 1-based id, so record 7 gives "RA007". Only the
             ' id is sent; the reply fills the row.
-            Dim command As String = "RA" & idRecord.ToString().PadLeft(3, "0")
+            Dim command As String = CMD_READ & CMD_PRODUCT & idRecord.ToString().PadLeft(3, "0")
             status = PRODUCT_GETTING
             Send(command, True)
             idForTimeOut = idRecord
@@ -69,7 +69,7 @@ Partial Public Class FormMain
     Private Sub GetDescription(ByVal idProduct As Integer, ByVal descriptionRow As Integer)
         ' descriptionRow is 0-based but the terminal line is 1-based with 2 digits. For example,
         ' product 12 and row 0 give "RD012T01".
-        Dim command As String = "RD" & idProduct.ToString().PadLeft(3, "0") & "T" & (descriptionRow + 1).ToString().PadLeft(2, "0")
+        Dim command As String = CMD_READ & CMD_DESCRIPTION & idProduct.ToString().PadLeft(3, "0") & "T" & (descriptionRow + 1).ToString().PadLeft(2, "0")
         status = DESCRIPTION_GETTING
         Send(command, True)
     End Sub
@@ -81,7 +81,7 @@ Partial Public Class FormMain
 
         If (idRecord <= CustomersBindingSource.Count) Then
             ' Same rule as products: "RC" plus the 3-digit id of the next selected row.
-            Dim command As String = "RC" & idRecord.ToString().PadLeft(3, "0")
+            Dim command As String = CMD_READ & CMD_CUSTOMER & idRecord.ToString().PadLeft(3, "0")
             status = CUSTOMER_GETTING
             Send(command, True)
             idForTimeOut = idRecord
@@ -97,7 +97,7 @@ Partial Public Class FormMain
 
         If (idRecord <= CategoriesBindingSource.Count) Then
             ' "RG" plus the 3-digit id of the next selected row.
-            Dim command As String = "RG" & idRecord.ToString().PadLeft(3, "0")
+            Dim command As String = CMD_READ & CMD_CATEGORY & idRecord.ToString().PadLeft(3, "0")
             status = CATEGORY_GETTING
             Send(command, True)
             idForTimeOut = idRecord
@@ -113,7 +113,7 @@ Partial Public Class FormMain
 
         If (idRecord <= FreetextBindingSource.Count) Then
             ' "RT" plus the 3-digit id of the next selected row.
-            Dim command As String = "RT" & idRecord.ToString().PadLeft(3, "0")
+            Dim command As String = CMD_READ & CMD_FREETXT & idRecord.ToString().PadLeft(3, "0")
             status = FREETXT_GETTING
             Send(command, True)
             idForTimeOut = idRecord
@@ -160,8 +160,8 @@ Partial Public Class FormMain
             Else
                 row("PrintFormat") = fields(9)
             End If
-            row("CategoryId") = CInt(fields(CATEGORY_SENT))
-            row("CustomerId") = CInt(fields(FREETXT_SENDING))
+            row("CategoryId") = CInt(fields(10))
+            row("CustomerId") = CInt(fields(11))
 
             ' Received data marks the file as unsaved, so the read commands ask to save before
             ' reloading.
@@ -371,9 +371,9 @@ Partial Public Class FormMain
             [xor] = [xor] Xor Asc(check(index - 1))
         Next
         ' The checksum is the XOR of every character's Asc code, shown as two characters. The low
-        ' one comes from the bits kept by the DESCRIPTION_GETTING mask, offset into the digit
-        ' range like the high one. An empty string gives an XOR of 0.
-        Dim myChar As Integer = CInt([xor] And DESCRIPTION_GETTING) + &H30
+        ' one comes from the bits kept by the &HF mask, offset into the digit range like the high
+        ' one. An empty string gives an XOR of 0.
+        Dim myChar As Integer = ([xor] And &HF) + &H30
         If myChar > &H39 Then myChar += 7
         ' The high nibble becomes one hex digit. Adding 7 past '9' moves values 10 to 15 from ':'
         ' onward to 'A' to 'F'. For example, XOR &HB7 keeps &HB0, and &HB0 / &H10 = 11. Adding
@@ -391,7 +391,7 @@ Partial Public Class FormMain
         ' A status of 0 disables every read and write command. Any positive status enables the
         ' table-wide ones, and the single-record commands also depend on the current table having
         ' a current row.
-        If status > 0 Then
+        If status > DISCONNECTED Then
             ReadProductsToolStrip.Enabled = True
             ReadProductsMenuStrip.Enabled = True
             ReadCustomersToolStrip.Enabled = True
@@ -415,7 +415,7 @@ Partial Public Class FormMain
             WriteAllMenuStrip.Enabled = True
 
             Select Case currentTable
-                Case 0
+                Case PRODUCT
                     If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
@@ -444,7 +444,7 @@ Partial Public Class FormMain
                         ReadRecordToolStrip.Enabled = False
                         ReadRecordMenuStrip.Enabled = False
                     End If
-                Case 1
+                Case CUSTOMER
                     If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
@@ -471,7 +471,7 @@ Partial Public Class FormMain
                         ReadRecordToolStrip.Enabled = False
                         ReadRecordMenuStrip.Enabled = False
                     End If
-                Case 2
+                Case CATEGORY
                     If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 Then
                         WriteRecordToolStrip.Enabled = True
                         WriteRecordMenuStrip.Enabled = True
@@ -562,10 +562,10 @@ Partial Public Class FormMain
 
     Private Sub DataGridContextMenu_Opening(ByVal sender As Object, ByVal e As CancelEventArgs) Handles DataGridContextMenu.Opening
         Select Case currentTable
-            Case 0
+            Case PRODUCT
                 ' The same rule as the menu bar: the context entries need a current row and a
                 ' status above 0.
-                If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 And status > 0 Then
+                If DataGridProducts.CurrentRow IsNot Nothing AndAlso DataGridProducts.CurrentRow.Index >= 0 And status > DISCONNECTED Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridProducts.SelectedRows.Count <= 1) Then
@@ -581,8 +581,8 @@ Partial Public Class FormMain
                     WriteRecordContextMenu.Enabled = False
                     ReadRecordContextMenu.Enabled = False
                 End If
-            Case 1
-                If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 And status > 0 Then
+            Case CUSTOMER
+                If DataGridCustomers.CurrentRow IsNot Nothing AndAlso DataGridCustomers.CurrentRow.Index >= 0 And status > DISCONNECTED Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridCustomers.SelectedRows.Count <= 1) Then
@@ -599,8 +599,8 @@ Partial Public Class FormMain
                     ReadRecordContextMenu.Enabled = False
                 End If
 
-            Case 2
-                If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 And status > 0 Then
+            Case CATEGORY
+                If DataGridCategories.CurrentRow IsNot Nothing AndAlso DataGridCategories.CurrentRow.Index >= 0 And status > DISCONNECTED Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridCategories.SelectedRows.Count <= 1) Then
@@ -617,7 +617,7 @@ Partial Public Class FormMain
                     ReadRecordContextMenu.Enabled = False
                 End If
             Case Else
-                If DataGridFreetext.CurrentRow IsNot Nothing AndAlso DataGridFreetext.CurrentRow.Index >= 0 And status > 0 Then
+                If DataGridFreetext.CurrentRow IsNot Nothing AndAlso DataGridFreetext.CurrentRow.Index >= 0 And status > DISCONNECTED Then
                     WriteRecordContextMenu.Enabled = True
                     ReadRecordContextMenu.Enabled = True
                     If (DataGridFreetext.SelectedRows.Count <= 1) Then
@@ -643,64 +643,64 @@ Partial Public Class FormMain
     End Sub
 
     Private Sub WriteProductsToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteProductsToolStrip.Click, WriteProductsMenuStrip.Click
-        SelectTable(0)
+        SelectTable(PRODUCT)
         SelectAllRows(DataGridProducts)
-        WriteRecords(0)
+        WriteRecords(PRODUCT)
     End Sub
 
     Private Sub WriteCustomersToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteCustomersToolStrip.Click, WriteCustomersMenuStrip.Click
-        SelectTable(1)
+        SelectTable(CUSTOMER)
         SelectAllRows(DataGridCustomers)
-        WriteRecords(1)
+        WriteRecords(CUSTOMER)
     End Sub
 
     Private Sub WriteCategoriesToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteCategoriesToolStrip.Click, WriteCategoriesMenuStrip.Click
-        SelectTable(2)
+        SelectTable(CATEGORY)
         SelectAllRows(DataGridCategories)
-        WriteRecords(2)
+        WriteRecords(CATEGORY)
     End Sub
 
     Private Sub WriteFreetextToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteFreetextToolStrip.Click, WriteFreetextMenuStrip.Click
-        SelectTable(3)
+        SelectTable(FREETXT)
         SelectAllRows(DataGridFreetext)
-        WriteRecords(3)
+        WriteRecords(FREETXT)
     End Sub
 
     Private Sub WriteAllToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles WriteAllToolStrip.Click, WriteAllMenuStrip.Click
-        SelectTable(0)
+        SelectTable(PRODUCT)
         SelectAllRows(DataGridProducts)
-        WriteRecords(0)
+        WriteRecords(PRODUCT)
         ' Keeps pumping messages until this table's transfer finishes and the status is no longer
         ' 0, so the next table does not start while one is in progress.
-        While DataTransfer Or (status = 0)
+        While DataTransfer Or (status = DISCONNECTED)
             My.Application.DoEvents()
         End While
-        SelectTable(1)
+        SelectTable(CUSTOMER)
         SelectAllRows(DataGridCustomers)
-        WriteRecords(1)
-        While DataTransfer Or (status = 0)
+        WriteRecords(CUSTOMER)
+        While DataTransfer Or (status = DISCONNECTED)
             My.Application.DoEvents()
         End While
         ' Categories are sent only for LA688_EXT files.
         If fileExt = LA688_EXT Then
-            SelectTable(2)
+            SelectTable(CATEGORY)
             SelectAllRows(DataGridCategories)
-            WriteRecords(2)
-            While DataTransfer Or (status = 0)
+            WriteRecords(CATEGORY)
+            While DataTransfer Or (status = DISCONNECTED)
                 My.Application.DoEvents()
             End While
         End If
-        SelectTable(3)
+        SelectTable(FREETXT)
         SelectAllRows(DataGridFreetext)
         ' The last table is started but not awaited, so this handler returns while free texts are
         ' still being sent.
-        WriteRecords(3)
+        WriteRecords(FREETXT)
     End Sub
 
     Private Sub WriteRecords(ByVal table As Integer)
         Dim selectedCount As Integer
         Select Case table
-            Case 0
+            Case PRODUCT
                 ' With no selection, the current row is selected so at least one record is sent.
                 If DataGridProducts.SelectedRows.Count = 0 Then
                     DataGridProducts.CurrentRow.Selected = True
@@ -709,13 +709,13 @@ Partial Public Class FormMain
                 ' The first record is sent before EnableDataTransfer receives the total used for
                 ' progress.
                 WriteProduct(1)
-            Case 1
+            Case CUSTOMER
                 If DataGridCustomers.SelectedRows.Count = 0 Then
                     DataGridCustomers.CurrentRow.Selected = True
                 End If
                 selectedCount = DataGridCustomers.SelectedRows.Count
                 WriteCustomer(1)
-            Case 2
+            Case CATEGORY
                 If DataGridCategories.SelectedRows.Count = 0 Then
                     DataGridCategories.CurrentRow.Selected = True
                 End If
@@ -741,41 +741,41 @@ Partial Public Class FormMain
         If fileSaved = False Then
             RequestSave(filePath, fileName, fileExt)
         End If
-        InitializeList(0)
-        SelectTable(0)
+        InitializeList(PRODUCT)
+        SelectTable(PRODUCT)
         ' A table-wide read selects every row, so each one is requested in turn.
         SelectAllRows(DataGridProducts)
-        GetRecords(0)
+        GetRecords(PRODUCT)
     End Sub
 
     Private Sub ReadCustomersToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadCustomersToolStrip.Click, ReadCustomersMenuStrip.Click
         If fileSaved = False Then
             RequestSave(filePath, fileName, fileExt)
         End If
-        InitializeList(1)
-        SelectTable(1)
+        InitializeList(CUSTOMER)
+        SelectTable(CUSTOMER)
         SelectAllRows(DataGridCustomers)
-        GetRecords(1)
+        GetRecords(CUSTOMER)
     End Sub
 
     Private Sub ReadCategoriesToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadCategoriesToolStrip.Click, ReadCategoriesMenuStrip.Click
         If fileSaved = False Then
             RequestSave(filePath, fileName, fileExt)
         End If
-        InitializeList(2)
-        SelectTable(2)
+        InitializeList(CATEGORY)
+        SelectTable(CATEGORY)
         SelectAllRows(DataGridCategories)
-        GetRecords(2)
+        GetRecords(CATEGORY)
     End Sub
 
     Private Sub ReadFreetextToolStrip_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReadFreetextToolStrip.Click, ReadFreetextMenuStrip.Click
         If fileSaved = False Then
             RequestSave(filePath, fileName, fileExt)
         End If
-        InitializeList(3)
-        SelectTable(3)
+        InitializeList(FREETXT)
+        SelectTable(FREETXT)
         SelectAllRows(DataGridFreetext)
-        GetRecords(3)
+        GetRecords(FREETXT)
     End Sub
 
 

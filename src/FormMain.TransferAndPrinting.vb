@@ -18,10 +18,10 @@ Partial Public Class FormMain
         End If
 
         'Read Products
-        InitializeList(0)
-        SelectTable(0)
+        InitializeList(PRODUCT)
+        SelectTable(PRODUCT)
         SelectAllRows(DataGridProducts)
-        GetRecords(0)
+        GetRecords(PRODUCT)
 
         ' Pumps UI messages until the transfer flag is cleared and status has left DISCONNECTED. The loop
         ' ends only when both conditions are false.
@@ -32,10 +32,10 @@ Partial Public Class FormMain
         Thread.Sleep(500)
 
         'Read Users
-        InitializeList(1)
-        SelectTable(1)
+        InitializeList(CUSTOMER)
+        SelectTable(CUSTOMER)
         SelectAllRows(DataGridCustomers)
-        GetRecords(1)
+        GetRecords(CUSTOMER)
 
         While DataTransfer Or status = DISCONNECTED
             My.Application.DoEvents()
@@ -44,10 +44,10 @@ Partial Public Class FormMain
         'Read Categories (Only for .la688)
         If fileExt = LA688_EXT Then
             Thread.Sleep(500)
-            InitializeList(2)
-            SelectTable(2)
+            InitializeList(CATEGORY)
+            SelectTable(CATEGORY)
             SelectAllRows(DataGridCategories)
-            GetRecords(2)
+            GetRecords(CATEGORY)
 
             While DataTransfer Or status = DISCONNECTED
                 My.Application.DoEvents()
@@ -56,11 +56,11 @@ Partial Public Class FormMain
 
         'Read Freetext
         Thread.Sleep(500)
-        InitializeList(3)
-        SelectTable(3)
+        InitializeList(FREETXT)
+        SelectTable(FREETXT)
         SelectAllRows(DataGridFreetext)
         ' Unlike the earlier tables, no wait loop follows this last read.
-        GetRecords(3)
+        GetRecords(FREETXT)
     End Sub
 
     'GET SINGLE OR MULTIPLE RECORD
@@ -69,7 +69,7 @@ Partial Public Class FormMain
         Dim recordQuantity As Integer
 
         Select Case table
-            Case 0
+            Case PRODUCT
                 ' When nothing is selected, the current row is used. This needs CurrentRow to be
                 ' set, so the grid must have a current cell.
                 If DataGridProducts.SelectedRows.Count = 0 Then
@@ -80,7 +80,7 @@ Partial Public Class FormMain
                 recordQuantity = DataGridProducts.SelectedRows.Count
                 GetProduct(1)
 
-            Case 1
+            Case CUSTOMER
                 If DataGridCustomers.SelectedRows.Count = 0 Then
                     DataGridCustomers.CurrentRow.Selected = True
                 End If
@@ -88,7 +88,7 @@ Partial Public Class FormMain
                 recordQuantity = DataGridCustomers.SelectedRows.Count
                 GetCustomer(1)
 
-            Case 2
+            Case CATEGORY
                 If DataGridCategories.SelectedRows.Count = 0 Then
                     DataGridCategories.CurrentRow.Selected = True
                 End If
@@ -123,7 +123,7 @@ Partial Public Class FormMain
 
         Select Case currentTable
             'Products data
-            Case 0
+            Case PRODUCT
                 If descriptionsEnabled Then
                     ' With descriptions enabled, each product can carry up to maxDescriptionRows
                     ' sub-records. Every other table has exactly one.
@@ -135,13 +135,13 @@ Partial Public Class FormMain
                 tlp = TlpProducts
 
                 'Users data
-            Case 1
+            Case CUSTOMER
                 FormTrasmissione.MaxSubRecords = 1
 
                 tlp = TlpCustomers
 
                 'Categories data
-            Case 2
+            Case CATEGORY
                 FormTrasmissione.MaxSubRecords = 1
 
                 tlp = TlpCategories
@@ -205,9 +205,9 @@ Partial Public Class FormMain
 
             'New connection mode (0 = serial, 1 = TCP)
             If fi.RdbSerial.Checked Then
-                connectionMode = 0
+                connectionMode = SERIAL
             Else
-                connectionMode = 1
+                connectionMode = NETWORK
             End If
 
             'Save Connection mode to settings
@@ -235,18 +235,18 @@ Partial Public Class FormMain
 
             ' Index map of scaleParameters: 0 = COM port, 1 = address, 2 = scale name, 3 =
             ' program, 4 = expansion. Entry i of each list describes the same scale.
-            scaleParameters(2) = scale
-            scaleParameters(0) = comPort
-            scaleParameters(1) = address
-            scaleParameters(3) = program
-            scaleParameters(4) = expansion
+            scaleParameters(SCALE_NAME) = scale
+            scaleParameters(SERIAL) = comPort
+            scaleParameters(NETWORK) = address
+            scaleParameters(SCALE_PRG) = program
+            scaleParameters(SCALE_EXP) = expansion
 
             ' Read before the combobox is cleared, because clearing drops the selection.
             currScale = ScaleToolStrip.SelectedIndex
 
             'Update the scales` combobox
             ScaleToolStrip.Items.Clear()
-            ScaleToolStrip.Items.AddRange(scaleParameters(2).ToArray())
+            ScaleToolStrip.Items.AddRange(scaleParameters(SCALE_NAME).ToArray())
 
             If ScaleToolStrip.Items.Count > 0 Then
                 ' The previous index is kept if it still exists, and -1 becomes 0. An empty scale
@@ -276,11 +276,11 @@ Partial Public Class FormMain
             My.Settings.ExpansionList.Clear()
 
             'Save scale parameters
-            My.Settings.ScaleList.AddRange(scaleParameters(2).ToArray())
-            My.Settings.ComPortList.AddRange(scaleParameters(0).ToArray())
-            My.Settings.AddressList.AddRange(scaleParameters(1).ToArray())
-            My.Settings.ProgramList.AddRange(scaleParameters(3).ToArray())
-            My.Settings.ExpansionList.AddRange(scaleParameters(4).ToArray())
+            My.Settings.ScaleList.AddRange(scaleParameters(SCALE_NAME).ToArray())
+            My.Settings.ComPortList.AddRange(scaleParameters(SERIAL).ToArray())
+            My.Settings.AddressList.AddRange(scaleParameters(NETWORK).ToArray())
+            My.Settings.ProgramList.AddRange(scaleParameters(SCALE_PRG).ToArray())
+            My.Settings.ExpansionList.AddRange(scaleParameters(SCALE_EXP).ToArray())
 
             ' NumPort.Value is a Decimal, so it is converted to the integer port number.
             tcpPort = Convert.ToInt32(fi.NumPort.Value)
@@ -305,11 +305,11 @@ Partial Public Class FormMain
         currentScale = ScaleToolStrip.SelectedIndex
 
         'Check if current scale can manage descriptions; with no scale (-1) the rows are 12
-        If currentScale >= 0 AndAlso scaleParameters(4).Item(currentScale) Then
+        If currentScale >= 0 AndAlso scaleParameters(SCALE_EXP).Item(currentScale) Then
             maxDescriptionRows = MAX_DESCRIPTION_ROWS_EXP
         Else
             ' Without expansion, a product holds at most 12 description rows.
-            maxDescriptionRows = 12
+            maxDescriptionRows = MAX_DESCRIPTION_ROWS_STD
         End If
 
         'Save Current scale to settings
@@ -324,7 +324,7 @@ Partial Public Class FormMain
     'Set the data grid column`s width based on the current scale
     Private Sub SetColumnsByScale(ByVal idScale As Integer)
         'Check if you can read or write data in decimal (<program> = LA68801)
-        If idScale >= 0 AndAlso scaleParameters(3).Item(idScale) = LA68801 Then
+        If idScale >= 0 AndAlso scaleParameters(SCALE_PRG).Item(idScale) = LA68801 Then
 
             'When the scale`s program is LA68801 , the price field is called "Average Unit Weight" and it represent the average weight of a product unit.
             ColumnProductPrice.HeaderText = "P.M.U. (g)"
@@ -384,7 +384,7 @@ Partial Public Class FormMain
         Dim printer As System.Drawing.Printing.PrintDocument = Nothing
 
         'Set Orientation depending on current table
-        If currentTable = 0 Then
+        If currentTable = PRODUCT Then
 
             'Set Orientation
             PrintProducts.DefaultPageSettings.Landscape = True
@@ -398,7 +398,7 @@ Partial Public Class FormMain
                 printer = PrintProducts
             End If
 
-        ElseIf currentTable = 1 Then
+        ElseIf currentTable = CUSTOMER Then
 
             'Set Orientation
             PrintCustomers.DefaultPageSettings.Landscape = True
@@ -412,7 +412,7 @@ Partial Public Class FormMain
                 printer = PrintCustomers
             End If
 
-        ElseIf currentTable = 2 Then
+        ElseIf currentTable = CATEGORY Then
 
             'Set Orientation
             PrintCategories.DefaultPageSettings.Landscape = False
@@ -609,7 +609,7 @@ Partial Public Class FormMain
 
                             End If
 
-                            ValueToPrint = ValueToPrint.PadLeft(CATEGORY_SENT)
+                            ValueToPrint = ValueToPrint.PadLeft(10)
 
                         ElseIf DataGridProducts.Columns(col).Name = ColumnProductPrintFormat.Name Then
                             'Columns = Product Print Format

@@ -60,8 +60,9 @@ Partial Public Class FormMain
 #Region " Communication "
 
     ''' <summary>
-    ''' SERIAL and NETWORK share the 0 to 4 range with the SCALE_ values. A bare number from this
-    ''' group does not say which constant was meant. connectionMode starts at 0, which is SERIAL.
+    ''' SERIAL and NETWORK are the connection modes. With the SCALE_ values they also index the
+    ''' lists of scaleParameters: SERIAL the COM ports, NETWORK the addresses. connectionMode starts
+    ''' at 0, which is SERIAL.
     ''' </summary>
     Public Const SERIAL As Integer = 0
     Public Const NETWORK As Integer = 1

@@ -205,7 +205,7 @@ Public Class FormRicerca
     ''' </summary>
     Private Sub SearchRecords(ByVal parameter As Integer)
         Try
-            If currentTable < 2 Then
+            If currentTable < CATEGORY Then
                 For count As Integer = 0 To 9
                     ' Links are looked up by name inside PnlMain, so the names LinkLabel0 to
                     ' LinkLabel9 and their parent must stay as they are.

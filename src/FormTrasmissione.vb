@@ -208,7 +208,7 @@ Public Class FormTrasmissione
             actualRecord = Delta
             numberRecord = actualRecord
             If LblSubBar.Width <= Delta Then
-                If MaxSubRecords > 12 Then
+                If MaxSubRecords > FormMain.MAX_DESCRIPTION_ROWS_STD Then
                     LblSubBar.Text += "========"
 
                 Else
