@@ -229,15 +229,14 @@ Public Class FormDescrizioni
             Dim TmpCursor As Integer = TxbDescriptions.SelectionStart
             Dim TmpSelLen As Integer = TxbDescriptions.SelectionLength
             ' Select text
-            Dim TmpStartIndex As Integer = startIndex
-            Dim TmpLen As Integer = TxbDescriptions.TextLength - TmpStartIndex
-            TxbDescriptions.SelectionStart = TmpStartIndex
+            Dim TmpLen As Integer = TxbDescriptions.TextLength - startIndex
+            TxbDescriptions.SelectionStart = startIndex
             TxbDescriptions.SelectionLength = TmpLen
             ' Imposta Giallo
             TxbDescriptions.SelectionColor = Color.Yellow
             ' Select precedente
             TxbDescriptions.SelectionStart = 0
-            TxbDescriptions.SelectionLength = TmpStartIndex
+            TxbDescriptions.SelectionLength = startIndex
             ' Imposta Bianco
             TxbDescriptions.SelectionColor = Color.White
             ' Ripristino cursor location

@@ -8,10 +8,10 @@ Partial Public Class FormMain
         ' Any exception here is swallowed and the edit is kept.
         Try
             '						routine richiamata anche nelle DataGrid di Clienti o Categorie
-            Dim DataGrid As DataGridView = sender
+            Dim grid As DataGridView = sender
             ' Both values are trimmed of spaces, so a blank value or a change only in leading or
             ' trailing spaces is not checked.
-            Dim originalRecord As String = DataGrid(e.ColumnIndex, e.RowIndex).FormattedValue.ToString.TrimStart(Chr(32)).TrimEnd(Chr(32))
+            Dim originalRecord As String = grid(e.ColumnIndex, e.RowIndex).FormattedValue.ToString.TrimStart(Chr(32)).TrimEnd(Chr(32))
             Dim modifiedRecord As String = e.FormattedValue.ToString.TrimStart(Chr(32)).TrimEnd(Chr(32))
             If modifiedRecord <> String.Empty AndAlso modifiedRecord <> originalRecord Then
                 ' Only key columns are checked: product code and name, customer code and name,
@@ -19,7 +19,7 @@ Partial Public Class FormMain
                 If (sender Is DataGridProducts AndAlso (e.ColumnIndex = ColumnProductCode.Index Or e.ColumnIndex = ColumnProductName.Index)) Or (sender Is DataGridCustomers AndAlso (e.ColumnIndex = ColumnCustomerCode.Index Or e.ColumnIndex = ColumnCustomerName.Index)) Or (sender Is DataGridCategories AndAlso e.ColumnIndex = ColumnCategoryName.Index) Or (sender Is DataGridFreetext AndAlso e.ColumnIndex = ColumnFreetextHead.Index) Then
                     ' A separate BindingSource on the same table, so the filter does not move or
                     ' narrow the grid's own view.
-                    Dim BindingSource = New BindingSource(DataSetArchive, CType(DataGrid.DataSource, BindingSource).DataMember)
+                    Dim lookup As New BindingSource(DataSetArchive, CType(grid.DataSource, BindingSource).DataMember)
                     ' Escaping for the LIKE expression: a quote is doubled, and *, %, [ and ] are
                     ' wrapped in brackets so they match literally. "50%" becomes 50[%]. With no
                     ' wildcard left, LIKE compares the whole value.
@@ -34,19 +34,19 @@ Partial Public Class FormMain
                                 filterValue.Append(filterChar)
                         End Select
                     Next
-                    BindingSource.Filter = DataGrid.Columns(e.ColumnIndex).DataPropertyName & " LIKE '" & filterValue.ToString & "'"
+                    lookup.Filter = grid.Columns(e.ColumnIndex).DataPropertyName & " LIKE '" & filterValue.ToString & "'"
                     ' The row being edited still holds its old value, which differs from the new
                     ' one, so it does not match itself.
-                    If BindingSource.Count > 0 Then
-                        If MsgBox(DataGrid.Columns(e.ColumnIndex).HeaderText & "  '" & modifiedRecord & "'  già presente in archivio !  Continuare con le modifiche ?    ", vbYesNo) = vbNo Then
+                    If lookup.Count > 0 Then
+                        If MsgBox(grid.Columns(e.ColumnIndex).HeaderText & "  '" & modifiedRecord & "'  già presente in archivio !  Continuare con le modifiche ?    ", vbYesNo) = vbNo Then
                             ' Cancel keeps the focus in the cell. CancelEdit restores the old
                             ' value, and BeginEdit(True) reopens the cell with the text selected.
                             e.Cancel = True
-                            DataGrid.CancelEdit()
-                            DataGrid.BeginEdit(True)
+                            grid.CancelEdit()
+                            grid.BeginEdit(True)
                         End If
                     End If
-                    BindingSource.Dispose()
+                    lookup.Dispose()
                 End If
             End If
         Catch
@@ -122,10 +122,9 @@ Partial Public Class FormMain
     Private Sub OpenFileDialog_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog.FileOk
         'evento FileOk  del  openFileDialog
         'apre file
-        Dim FullPath As String = OpenFileDialog.FileName
-        Dim File = My.Computer.FileSystem.GetFileInfo(FullPath)
+        Dim info = My.Computer.FileSystem.GetFileInfo(OpenFileDialog.FileName)
         ' OpenFileArc takes the folder, the name without extension and the extension separately.
-        OpenFileArc(File.DirectoryName, IO.Path.GetFileNameWithoutExtension(File.Name), File.Extension)
+        OpenFileArc(info.DirectoryName, IO.Path.GetFileNameWithoutExtension(info.Name), info.Extension)
     End Sub
     Private Sub BtnSearchProduct_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSearchProduct.Click, BtnSearchCustomer.Click, BtnSearchCategory.Click
         '                 routine richiamata anche nelle Tlp di Clienti o Categorie
@@ -138,58 +137,56 @@ Partial Public Class FormMain
 
         ' A new archive keeps its default name under mainPath. The search works on the saved file,
         ' so the archive has to be saved first.
-        If filePath & "\" & fileName & fileExt = mainPath & "\Nuovo archivio" & fileExt Then
+        If filePath & "\" & fileName & fileExt = mainPath & "\" & DEFAULT_NAME & fileExt Then
             MsgBox("Salvare il file prima di effettuare la ricerca .    ", vbInformation)
             Exit Sub
         End If
 
-        Dim FormSearch As New FormRicerca
-        Dim ItemTableLayout As TableLayoutPanel
+        Dim searchForm As New FormRicerca
+        Dim tableLayout As TableLayoutPanel
         ' The search buttons are Panels, and this cast fails for any other sender.
-        Dim FirstControl As Panel = sender
+        Dim button As Panel = sender
         Select Case True
-            Case FirstControl Is BtnSearchProduct
-                FormSearch.table = PRODUCT
+            Case button Is BtnSearchProduct
+                searchForm.table = PRODUCT
                 ' The search form takes a one-based record position and returns one.
-                FormSearch.id = ProductsBindingSource.Position + 1
-                ItemTableLayout = TlpProducts
-            Case FirstControl Is BtnSearchCustomer
-                FormSearch.table = CUSTOMER
-                FormSearch.id = CustomersBindingSource.Position + 1
-                ItemTableLayout = TlpCustomers
+                searchForm.id = ProductsBindingSource.Position + 1
+                tableLayout = TlpProducts
+            Case button Is BtnSearchCustomer
+                searchForm.table = CUSTOMER
+                searchForm.id = CustomersBindingSource.Position + 1
+                tableLayout = TlpCustomers
             Case Else
-                FormSearch.table = CATEGORY
-                FormSearch.id = CategoriesBindingSource.Position + 1
-                ItemTableLayout = TlpCategories
+                searchForm.table = CATEGORY
+                searchForm.id = CategoriesBindingSource.Position + 1
+                tableLayout = TlpCategories
         End Select
 
-        FormSearch.Size = ItemTableLayout.Size
-        Dim LocationOrigin As New Point(0, 0)
+        searchForm.Size = tableLayout.Size
         ' The form always opens at the top left corner of the products layout, sized like the
         ' chosen table's layout.
-        Dim LocationOnScreen As Point = TlpProducts.PointToScreen(LocationOrigin)
-        FormSearch.Location = LocationOnScreen
-        If filePath <> mainPath Or fileName <> DEFAULT_NAME Then FormSearch.file = filePath & "\" & fileName & fileExt
-        FormSearch.ShowDialog()
+        searchForm.Location = TlpProducts.PointToScreen(New Point(0, 0))
+        If filePath <> mainPath Or fileName <> DEFAULT_NAME Then searchForm.file = filePath & "\" & fileName & fileExt
+        searchForm.ShowDialog()
 
         'se id>0  al ritorno dalla ricerca posiziona il bindingSource
         'alla stessa riga cliccata in cella
-        Dim returnId = FormSearch.id
+        Dim returnId = searchForm.id
         ' A value of 0 or less means nothing was chosen. Otherwise it is turned back into a
         ' zero-based position.
         If returnId > 0 Then
-            If FormSearch.table = PRODUCT Then
+            If searchForm.table = PRODUCT Then
                 ProductsBindingSource.Position = returnId - 1
                 DataGridProducts.CurrentRow.Selected = True
-            ElseIf FormSearch.table = CUSTOMER Then
+            ElseIf searchForm.table = CUSTOMER Then
                 CustomersBindingSource.Position = returnId - 1
                 DataGridCustomers.CurrentRow.Selected = True
-            ElseIf FormSearch.table = CATEGORY Then
+            ElseIf searchForm.table = CATEGORY Then
                 CategoriesBindingSource.Position = returnId - 1
                 DataGridCategories.CurrentRow.Selected = True
             End If
         End If
-        FormSearch.Dispose()
+        searchForm.Dispose()
     End Sub
     '----------------------- AZIONI MENU MODIFICA DATAGRID, MENU CONTESTUALE ---------------
     '                            E TOOLBAR --------------------------
@@ -222,7 +219,7 @@ Partial Public Class FormMain
         End Select
     End Sub
     '------------------------ GESTIONE GESTIONE COMUNICAZIONE ---------------------------
-    Private Sub ComunicationManagement()
+    Private Sub CommunicationManagement()
         'richiamata dal timer, 
         'controlla se è richiesta la connessione (status=0)
         'o se l'invio è timedOut, la gestisce nello stato iniziale (status 1 o 2)
@@ -308,8 +305,7 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
         If data.Length > 0 Then
             data = SetSendingChars(data) 'trasforma i caratteri illeggibili dalle periferiche 
             If addChecksum Then
-                Dim checkSumStr As String = CheckSum(data)
-                data = data & ETX & checkSumStr
+                data = data & ETX & CheckSum(data)
             End If
             ' Frame layout is STX, data, optional ETX with checksum, then EOT. "N" without
             ' checksum becomes Chr(2) & "N" & Chr(4).
@@ -420,25 +416,25 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
         ' The buffer starts with STX here, so a length of 2 is an empty STX EOT frame, which is
         ' only discarded.
         If length > 2 Then
-            Dim RxBufferTemp As String = rxBuffer.Substring(0, length)
-            If RxBufferTemp.Contains(ACK) Then
+            Dim frame As String = rxBuffer.Substring(0, length)
+            If frame.Contains(ACK) Then
                 'conferma ricezione record, invia il successivo
-                If DataTransfer And (RxBufferTemp.Chars(1) = CMD_WRITE And length > 7) Then
-                    Dim recordCounter As Integer = CInt(RxBufferTemp.Substring(3, 3))
-                    If RxBufferTemp.Chars(2) = CMD_PRODUCT Then
+                If DataTransfer And (frame.Chars(1) = CMD_WRITE And length > 7) Then
+                    Dim recordCounter As Integer = CInt(frame.Substring(3, 3))
+                    If frame.Chars(2) = CMD_PRODUCT Then
                         status = PRODUCT_SENT
                         If descriptionsEnabled Then
                             WriteDescription(recordCounter, 0)
                         Else
                             WriteProduct(recordCounter + 1)
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = CMD_DESCRIPTION And length > 9 Then
-                        If RxBufferTemp.Chars(6) = "T" Then
+                    ElseIf frame.Chars(2) = CMD_DESCRIPTION And length > 9 Then
+                        If frame.Chars(6) = "T" Then
                             ' The device echoes the row number WriteDescription sent, which is one
                             ' above the zero-based index, so it is also the index of the next row.
                             ' Row index 0 goes out as "01", and an ack with "01" sends index 1
                             ' next. At maxDescriptionRows the next product follows.
-                            Dim rowCounter As Integer = CInt(RxBufferTemp.Substring(7, 2))
+                            Dim rowCounter As Integer = CInt(frame.Substring(7, 2))
                             status = DESCRIPTION_SENT
                             If rowCounter < maxDescriptionRows Then
                                 WriteDescription(recordCounter, rowCounter)
@@ -446,20 +442,20 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
                                 WriteProduct(recordCounter + 1)
                             End If
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = CMD_CUSTOMER Then
+                    ElseIf frame.Chars(2) = CMD_CUSTOMER Then
                         status = CUSTOMER_SENT
                         WriteCustomer(recordCounter + 1)
-                    ElseIf RxBufferTemp.Chars(2) = CMD_CATEGORY Then
+                    ElseIf frame.Chars(2) = CMD_CATEGORY Then
                         status = CATEGORY_SENT
                         WriteCategory(recordCounter + 1)
-                    ElseIf RxBufferTemp.Chars(2) = CMD_FREETXT Then
+                    ElseIf frame.Chars(2) = CMD_FREETXT Then
                         status = FREETXT_SENT
                         WriteFreetext(recordCounter + 1)
                     End If
                 End If
-            ElseIf RxBufferTemp.Contains(NAK) Then
+            ElseIf frame.Contains(NAK) Then
                 'record non accettato, ripete l'invio o la richiesta
-                If DataTransfer And RxBufferTemp.Chars(1) = CMD_WRITE Then
+                If DataTransfer And frame.Chars(1) = CMD_WRITE Then
                     ' On NAK the matching acknowledged status is set, and the record kept in
                     ' idForTimeOut is sent or requested again. The Write or Get call then sets the
                     ' waiting status once more.
@@ -476,7 +472,7 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
                         status = FREETXT_SENT
                         WriteFreetext(idForTimeOut)
                     End If
-                ElseIf DataTransfer And RxBufferTemp.Chars(1) = CMD_READ Then
+                ElseIf DataTransfer And frame.Chars(1) = CMD_READ Then
                     If status = PRODUCT_GETTING Or status = DESCRIPTION_GETTING Then
                         status = PRODUCT_GOT
                         GetProduct(idForTimeOut)
@@ -491,16 +487,16 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
                         GetFreetext(idForTimeOut)
                     End If
                 End If
-            ElseIf DataTransfer And RxBufferTemp.Chars(1) = CMD_READ Then
+            ElseIf DataTransfer And frame.Chars(1) = CMD_READ Then
                 'recupero ID e poi estrazione dei dati  per prodotto, descrizioni, per clienti, categorie e note libere
-                If RxBufferTemp.Substring(RxBufferTemp.Length - 3, 2) = CheckSum(RxBufferTemp.Substring(1, RxBufferTemp.Length - 5)) Then
-                    Dim recordCounter As Integer = CInt(RxBufferTemp.Substring(3, 3))
-                    If RxBufferTemp.Chars(2) = CMD_PRODUCT Then 'prodotto
+                If frame.Substring(frame.Length - 3, 2) = CheckSum(frame.Substring(1, frame.Length - 5)) Then
+                    Dim recordCounter As Integer = CInt(frame.Substring(3, 3))
+                    If frame.Chars(2) = CMD_PRODUCT Then 'prodotto
                         status = PRODUCT_GOT
                         ' The payload starts at the three-digit ID and stops before ETX. length -
                         ' 7 leaves out STX, command, table letter, ETX, the two checksum chars and
                         ' EOT.
-                        If SetProduct(RxBufferTemp.Substring(3, length - 7)) Then
+                        If SetProduct(frame.Substring(3, length - 7)) Then
                             If descriptionsEnabled Then
                                 GetDescription(recordCounter, 0)
                             Else
@@ -511,10 +507,10 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
                             ' moving on.
                             GetProduct(recordCounter)
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = CMD_DESCRIPTION Then ' descrizione
+                    ElseIf frame.Chars(2) = CMD_DESCRIPTION Then ' descrizione
                         status = DESCRIPTION_GOT
-                        Dim rowCounter As Integer = CInt(RxBufferTemp.Substring(7, 2))
-                        If SetDescription(RxBufferTemp.Substring(3, length - 7)) Then
+                        Dim rowCounter As Integer = CInt(frame.Substring(7, 2))
+                        If SetDescription(frame.Substring(3, length - 7)) Then
                             If rowCounter < maxDescriptionRows Then
                                 GetDescription(recordCounter, rowCounter)
                             Else
@@ -523,32 +519,32 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
                         Else
                             GetDescription(recordCounter, rowCounter - 1)
                         End If
-                    ElseIf RxBufferTemp.Chars(2) = CMD_CUSTOMER Then ' cliente
+                    ElseIf frame.Chars(2) = CMD_CUSTOMER Then ' cliente
                         status = CUSTOMER_GOT
                         ' The counter moves on only when the record was stored. Otherwise the same
                         ' record is requested again. Categories and free texts follow the same
                         ' rule.
-                        If SetCustomer(RxBufferTemp.Substring(3, length - 7)) Then recordCounter += 1
+                        If SetCustomer(frame.Substring(3, length - 7)) Then recordCounter += 1
                         GetCustomer(recordCounter)
-                    ElseIf RxBufferTemp.Chars(2) = CMD_CATEGORY Then ' categoria
+                    ElseIf frame.Chars(2) = CMD_CATEGORY Then ' categoria
                         status = CATEGORY_GOT
-                        If SetCategory(RxBufferTemp.Substring(3, length - 7)) Then recordCounter += 1
+                        If SetCategory(frame.Substring(3, length - 7)) Then recordCounter += 1
                         GetCategory(recordCounter)
-                    ElseIf RxBufferTemp.Chars(2) = CMD_FREETXT Then ' nota libera
+                    ElseIf frame.Chars(2) = CMD_FREETXT Then ' nota libera
                         status = FREETXT_GOT
-                        If SetFreetext(RxBufferTemp.Substring(3, length - 7)) Then recordCounter += 1
+                        If SetFreetext(frame.Substring(3, length - 7)) Then recordCounter += 1
                         GetFreetext(recordCounter)
                     End If
                 End If
                 ' Every read reply, valid or not, restarts the one-second wait.
                 verifyTimeout = VERIFY_INTERVAL / TimerApplication.Interval / 10
-            ElseIf RxBufferTemp.Chars(1) = CMD_VERIFY Then
+            ElseIf frame.Chars(1) = CMD_VERIFY Then
                 ' risposta all'identificazione periferica
-                If RxBufferTemp.Substring(RxBufferTemp.Length - 3, 2) = CheckSum(RxBufferTemp.Substring(1, RxBufferTemp.Length - 5)) Then
+                If frame.Substring(frame.Length - 3, 2) = CheckSum(frame.Substring(1, frame.Length - 5)) Then
                     status = CONNECTED
                     ' The seven chars from position 3 are the weight field, and its decimal count
                     ' sets the table decimals.
-                    SetTableDecimals(SetCurrentDecimals(RxBufferTemp.Substring(3, 7)))
+                    SetTableDecimals(SetCurrentDecimals(frame.Substring(3, 7)))
                 Else
                     status = DISCONNECTED
                 End If
@@ -574,7 +570,7 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
     Private Sub WriteProduct(ByVal idRecord As Integer)
         'prepara per l'invio della sincronizzazione prodotti
         'in caso di raggiungimento fine della tabella disabilita il flag di scrittura
-        'il ComunicationManagement verifica il time out nello stato di invio (status=3) e ripristina
+        'il CommunicationManagement verifica il time out nello stato di invio (status=3) e ripristina
         'la chiamata a WriteProduct per record/s
         While idRecord <= ProductsBindingSource.Count AndAlso Not DataGridProducts.Rows(idRecord - 1).Selected
             idRecord += 1
@@ -650,7 +646,7 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
     Private Sub WriteCustomer(ByVal idRecord As Integer)
         'prepara per l'invio della sincronizzazione clienti
         'in caso di raggiungimento fine della tabella disabilita il flag di scrittura
-        'il ComunicationManagement verifica il time out nello stato di invio (status=7) e ripristina
+        'il CommunicationManagement verifica il time out nello stato di invio (status=7) e ripristina
         'la chiamata a WriteCustomer per record/s
         While idRecord <= CustomersBindingSource.Count AndAlso Not DataGridCustomers.Rows(idRecord - 1).Selected
             idRecord += 1
@@ -683,7 +679,7 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
     Private Sub WriteCategory(ByVal idRecord As Integer)
         'prepara per l'invio della sincronizzazione categorie
         'in caso di raggiungimento fine della tabella disabilita il flag di scrittura
-        'il ComunicationManagement verifica il time out nello stato di invio (status=9) e ripristina
+        'il CommunicationManagement verifica il time out nello stato di invio (status=9) e ripristina
         'la chiamata a WriteCategory per record/s
         While idRecord <= CategoriesBindingSource.Count AndAlso Not DataGridCategories.Rows(idRecord - 1).Selected
             idRecord += 1

@@ -73,7 +73,7 @@ Partial Public Class FormMain
 
     Private Sub OptionsMenuStrip_Click(ByVal sender As Object, ByVal e As EventArgs) Handles OptionsMenuStrip.Click
         'Saving code for back to original file when dialog box closed
-        Dim originalFilePatch As String = filePath
+        Dim originalFilePath As String = filePath
         Dim originalFileName As String = fileName
         Dim originalFileExt As String = fileExt
 
@@ -99,8 +99,8 @@ Partial Public Class FormMain
         Else
             ' The previous file is reopened only if it is outside mainPath and not named
             ' DEFAULT_NAME. Otherwise a new archive starts with the previous extension.
-            If originalFilePatch <> mainPath And originalFileName <> DEFAULT_NAME Then
-                OpenFileArc(originalFilePatch, originalFileName, originalFileExt)
+            If originalFilePath <> mainPath And originalFileName <> DEFAULT_NAME Then
+                OpenFileArc(originalFilePath, originalFileName, originalFileExt)
             Else
                 NewFileArc(originalFileExt)
             End If

@@ -12,9 +12,7 @@ Partial Public Class FormMain
         ' The dialog covers TlpProducts exactly, with the same size and its top-left corner in
         ' screen coordinates.
         descForm.Size = TlpProducts.Size
-        Dim origin As New Point(0, 0)
-        Dim screenLocation As Point = TlpProducts.PointToScreen(origin)
-        descForm.Location = screenLocation
+        descForm.Location = TlpProducts.PointToScreen(New Point(0, 0))
 
         descForm.LblProduct.Text = DataGridProducts("ColumnProductCode", DataGridProducts.CurrentCell.RowIndex).Value.ToString()
         ' The separator is added only when both the code and the name are non-empty.
@@ -384,7 +382,7 @@ Partial Public Class FormMain
         ScrollManagement()
         SaveManagement()
         DescriptionsManagement()
-        ComunicationManagement()
+        CommunicationManagement()
     End Sub
 
 #End Region
@@ -508,24 +506,24 @@ Partial Public Class FormMain
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event arguments</param>
     Private Sub BtnDown_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BtnDownProduct.MouseDown, BtnDownCustomer.MouseDown, BtnDownCategory.MouseDown, BtnDownFreetext.MouseDown
-        Dim tmp As Panel = DirectCast(sender, Panel)
-        tmp.BackgroundImage = My.Resources.WhiteArrowDX_down
+        Dim button As Panel = DirectCast(sender, Panel)
+        button.BackgroundImage = My.Resources.WhiteArrowDX_down
         Select Case True
-            Case tmp Is BtnDownProduct
+            Case button Is BtnDownProduct
                 ' One record is moved at once on press.
                 ProductsBindingSource.MoveNext()
-            Case tmp Is BtnDownCustomer
+            Case button Is BtnDownCustomer
                 CustomersBindingSource.MoveNext()
-            Case tmp Is BtnDownCategory
+            Case button Is BtnDownCategory
                 CategoriesBindingSource.MoveNext()
-            Case tmp Is BtnDownFreetext
+            Case button Is BtnDownFreetext
                 FreetextBindingSource.MoveNext()
         End Select
         ' The flag stays set until MouseUp on this button.
         downPressed = True
         ' With focus on the panel, TxbId_TextChanged ignores changes to the id boxes, since it
         ' acts only on the focused box.
-        Me.ActiveControl = tmp
+        Me.ActiveControl = button
     End Sub
 
     ''' <summary>
@@ -534,21 +532,21 @@ Partial Public Class FormMain
     ''' <param name="sender">Sender</param>
     ''' <param name="e">Event arguments</param>
     Private Sub BtnUp_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles BtnUpProduct.MouseDown, BtnUpCustomer.MouseDown, BtnUpCategory.MouseDown, BtnUpFreetext.MouseDown
-        Dim tmp As Panel = DirectCast(sender, Panel)
-        tmp.BackgroundImage = My.Resources.WhiteArrowSX_down
+        Dim button As Panel = DirectCast(sender, Panel)
+        button.BackgroundImage = My.Resources.WhiteArrowSX_down
         Select Case True
-            Case tmp Is BtnUpProduct
+            Case button Is BtnUpProduct
                 ProductsBindingSource.MovePrevious()
-            Case tmp Is BtnUpCustomer
+            Case button Is BtnUpCustomer
                 CustomersBindingSource.MovePrevious()
-            Case tmp Is BtnUpCategory
+            Case button Is BtnUpCategory
                 CategoriesBindingSource.MovePrevious()
-            Case tmp Is BtnUpFreetext
+            Case button Is BtnUpFreetext
                 FreetextBindingSource.MovePrevious()
         End Select
         ' The flag stays set until MouseUp on this button.
         upPressed = True
-        Me.ActiveControl = tmp
+        Me.ActiveControl = button
     End Sub
 
     ''' <summary>
@@ -799,28 +797,28 @@ Partial Public Class FormMain
         ' Only text changed while the box has focus moves the record. Changes made while it lacks
         ' focus are ignored.
         If sender Is Me.ActiveControl Then
-            Dim tmp As TextBox = DirectCast(sender, TextBox)
+            Dim box As TextBox = DirectCast(sender, TextBox)
             Dim bs As BindingSource
 
             Select Case True
-                Case tmp Is TxbIdProduct
+                Case box Is TxbIdProduct
                     bs = ProductsBindingSource
-                Case tmp Is TxbIdCustomer
+                Case box Is TxbIdCustomer
                     bs = CustomersBindingSource
-                Case tmp Is TxbIdCategory
+                Case box Is TxbIdCategory
                     bs = CategoriesBindingSource
                 Case Else
                     bs = FreetextBindingSource
             End Select
 
-            If tmp.Text = String.Empty Then
+            If box.Text = String.Empty Then
                 bs.MoveFirst()
             Else
-                If IsNumeric(tmp.Text) Then
+                If IsNumeric(box.Text) Then
                     ' Ids are 1-based and positions 0-based, so "12" moves to position 11. Values
                     ' below 1 go to the first record, values past the list, however large, to the
                     ' last. IsNumeric also accepts decimals, which CInt rounds: "2.6" gives position 2.
-                    Dim id As Integer = CInt(Math.Min(Math.Max(CDbl(tmp.Text), 0), bs.Count + 1)) - 1
+                    Dim id As Integer = CInt(Math.Min(Math.Max(CDbl(box.Text), 0), bs.Count + 1)) - 1
                     If id < 0 Then
                         id = 0
                     ElseIf id > bs.Count Then
@@ -831,8 +829,8 @@ Partial Public Class FormMain
                     Beep()
                     ' Restoring the current id re-enters this handler, now with a number, and
                     ' moves to the same record.
-                    tmp.Text = (bs.Position + 1).ToString()
-                    tmp.SelectAll()
+                    box.Text = (bs.Position + 1).ToString()
+                    box.SelectAll()
                 End If
             End If
         End If
@@ -887,8 +885,7 @@ Partial Public Class FormMain
             ' trimmed; tabs and line breaks stay. A Value of Nothing throws, and the catch leaves
             ' the cell unchanged.
             If Not grid.Columns(e.ColumnIndex).Name = "ColumnProductDescriptions" Then
-                Dim cellText As String = grid(e.ColumnIndex, e.RowIndex).Value.ToString().TrimStart(" "c).TrimEnd(" "c)
-                grid(e.ColumnIndex, e.RowIndex).Value = cellText
+                grid(e.ColumnIndex, e.RowIndex).Value = grid(e.ColumnIndex, e.RowIndex).Value.ToString().TrimStart(" "c).TrimEnd(" "c)
             End If
         Catch
             Exit Sub 'Only Catch

@@ -126,8 +126,7 @@ Partial Public Class FormMain
         Try
             str = SetGettingChars(str)
 
-            Dim fields As String() = _
-                str.Substring(0, str.Length).Split(vbTab)
+            Dim fields As String() = str.Split(vbTab)
 
             For i = 0 To fields.Length - 1
                 ' Only spaces are trimmed. Tabs are already consumed by the split.
@@ -246,8 +245,7 @@ Partial Public Class FormMain
         Try
             str = SetGettingChars(str)
 
-            Dim fields As String() = _
-                str.Substring(0, str.Length).Split(vbTab)
+            Dim fields As String() = str.Split(vbTab)
 
             For i = 0 To fields.Length - 1
                 fields(i) = fields(i).TrimStart(" ").TrimEnd(" ")
@@ -290,8 +288,7 @@ Partial Public Class FormMain
         Try
             str = SetGettingChars(str)
 
-            Dim fields As String() = _
-                str.Substring(0, str.Length).Split(vbTab)
+            Dim fields As String() = str.Split(vbTab)
 
             For i = 0 To fields.Length - 1
                 fields(i) = fields(i).TrimStart(" ").TrimEnd(" ")
@@ -329,8 +326,7 @@ Partial Public Class FormMain
         Try
             str = SetGettingChars(str)
 
-            Dim fields As String() = _
-                str.Substring(0, str.Length).Split(vbTab)
+            Dim fields As String() = str.Split(vbTab)
 
             For i = 0 To fields.Length - 1
                 fields(i) = fields(i).TrimStart(" ").TrimEnd(" ")
@@ -373,17 +369,17 @@ Partial Public Class FormMain
         ' The checksum is the XOR of every character's Asc code, shown as two characters. The low
         ' one comes from the bits kept by the &HF mask, offset into the digit range like the high
         ' one. An empty string gives an XOR of 0.
-        Dim myChar As Integer = ([xor] And &HF) + &H30
-        If myChar > &H39 Then myChar += 7
+        Dim lowDigit As Integer = ([xor] And &HF) + &H30
+        If lowDigit > &H39 Then lowDigit += 7
         ' The high nibble becomes one hex digit. Adding 7 past '9' moves values 10 to 15 from ':'
         ' onward to 'A' to 'F'. For example, XOR &HB7 keeps &HB0, and &HB0 / &H10 = 11. Adding
         ' &H30 gives &H3B, which is over &H39, so 7 more gives &H42, which is 'B'. The division is
         ' exact, so CInt does no rounding.
-        Dim myChar1 As Integer = CInt((([xor] And &HF0) / &H10) + &H30)
-        If myChar1 > &H39 Then myChar1 += 7
+        Dim highDigit As Integer = CInt((([xor] And &HF0) / &H10) + &H30)
+        If highDigit > &H39 Then highDigit += 7
 
         ' The high digit comes first in the returned pair.
-        Return Chr(myChar1) & Chr(myChar)
+        Return Chr(highDigit) & Chr(lowDigit)
     End Function
 
     Private Sub ToolsMenuStrip_DropDownOpening(ByVal sender As Object, ByVal e As EventArgs) Handles _

@@ -159,10 +159,7 @@ Partial Public Class FormMain
         ' and MaxSubRecords are updated.
         If Not FormTrasmissione.IsOpen Then
             FormTrasmissione.Size = tlp.Size
-            Dim loc As New Point(0, 0)
-            Dim screenLoc As Point = tlp.PointToScreen(loc)
-
-            FormTrasmissione.Location = screenLoc
+            FormTrasmissione.Location = tlp.PointToScreen(New Point(0, 0))
             FormTrasmissione.ShowDialog()
         End If
     End Sub
@@ -186,7 +183,7 @@ Partial Public Class FormMain
 #Region "Communication_Events"
 
     Private Sub SettingsMenuStrip_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SettingsMenuStrip.Click
-        Dim fi As FormImpostazioni
+        Dim settingsDialog As FormImpostazioni
         Dim scale As List(Of String)
         Dim comPort As List(Of String)
         Dim address As List(Of String)
@@ -194,17 +191,17 @@ Partial Public Class FormMain
         Dim expansion As List(Of String)
         Dim currScale As Integer
 
-        fi = New FormImpostazioni
-        fi.ShowDialog()
+        settingsDialog = New FormImpostazioni
+        settingsDialog.ShowDialog()
 
-        If fi.DialogResult = Windows.Forms.DialogResult.OK Then
+        If settingsDialog.DialogResult = Windows.Forms.DialogResult.OK Then
 
             'Disconnect the TCP networkPort and the serial port when the connection changes
             NetworkPort.Disconnect()
             SerialPort.Disconnect()
 
             'New connection mode (0 = serial, 1 = TCP)
-            If fi.RdbSerial.Checked Then
+            If settingsDialog.RdbSerial.Checked Then
                 connectionMode = SERIAL
             Else
                 connectionMode = NETWORK
@@ -221,15 +218,15 @@ Partial Public Class FormMain
             expansion = New List(Of String)
 
             'Get the data from form and add it to lists
-            For i As Integer = 0 To fi.DataGridScale.RowCount - 1
+            For i As Integer = 0 To settingsDialog.DataGridScale.RowCount - 1
                 ' Skips the grid's placeholder row for new entries, which holds no scale.
-                If i <> fi.DataGridScale.NewRowIndex Then
+                If i <> settingsDialog.DataGridScale.NewRowIndex Then
                     ' Stores the displayed text of each cell, not its underlying value.
-                    scale.Add(fi.DataGridScale.Item("ColumnScale", i).FormattedValue.ToString())
-                    comPort.Add(fi.DataGridScale.Item("ColumnCom", i).FormattedValue.ToString())
-                    address.Add(fi.DataGridScale.Item("ColumnAddress", i).FormattedValue.ToString())
-                    program.Add(fi.DataGridScale.Item("ColumnProgram", i).FormattedValue.ToString())
-                    expansion.Add(fi.DataGridScale.Item("ColumnExpansion", i).FormattedValue.ToString())
+                    scale.Add(settingsDialog.DataGridScale.Item("ColumnScale", i).FormattedValue.ToString())
+                    comPort.Add(settingsDialog.DataGridScale.Item("ColumnCom", i).FormattedValue.ToString())
+                    address.Add(settingsDialog.DataGridScale.Item("ColumnAddress", i).FormattedValue.ToString())
+                    program.Add(settingsDialog.DataGridScale.Item("ColumnProgram", i).FormattedValue.ToString())
+                    expansion.Add(settingsDialog.DataGridScale.Item("ColumnExpansion", i).FormattedValue.ToString())
                 End If
             Next
 
@@ -283,7 +280,7 @@ Partial Public Class FormMain
             My.Settings.ExpansionList.AddRange(scaleParameters(SCALE_EXP).ToArray())
 
             ' NumPort.Value is a Decimal, so it is converted to the integer port number.
-            tcpPort = Convert.ToInt32(fi.NumPort.Value)
+            tcpPort = Convert.ToInt32(settingsDialog.NumPort.Value)
             My.Settings.TcpPort = tcpPort
 
             My.Settings.Save()
@@ -297,7 +294,7 @@ Partial Public Class FormMain
             ' rebuilt.
             SetColumnsByScale(currentScale)
         End If
-        fi.Dispose()
+        settingsDialog.Dispose()
     End Sub
 
     Private Sub ScaleToolStrip_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ScaleToolStrip.SelectedIndexChanged

@@ -20,7 +20,7 @@ Public Class FormOpzioni
     End Sub
 
 
-    Private Sub BtnCancel_Button_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click
+    Private Sub BtnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnCancel.Click
 
         DialogResult = DialogResult.Cancel
         Me.Close()

@@ -50,7 +50,7 @@ Public Class FormRicerca
         End Set
     End Property
     ''' <summary>
-    ''' For the product table this must not be Nothing, since SetSerchTable calls EndsWith on it
+    ''' For the product table this must not be Nothing, since SetSearchTable calls EndsWith on it
     ''' during Load.
     ''' </summary>
     Public Property file() As String
@@ -116,7 +116,7 @@ Public Class FormRicerca
             DataSetArchive.Clear()
             DataSetArchive.ReadXml(currentFile, XmlReadMode.ReadSchema)
         End If
-        SetSerchTable()
+        SetSearchTable()
     End Sub
 #End Region
 
@@ -124,7 +124,7 @@ Public Class FormRicerca
     ''' Shows only the panel of currentTable and relabels the field links. The link number is the
     ''' parameter passed to SearchRecords.
     ''' </summary>
-    Private Sub SetSerchTable()
+    Private Sub SetSearchTable()
         Select Case currentTable
             Case PRODUCT
                 TlpProducts.Visible = True

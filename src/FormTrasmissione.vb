@@ -218,8 +218,7 @@ Public Class FormTrasmissione
         End If
 
         ' Aggiornamento percentuale
-        Dim num1 As Double = 100 / (totalRecords * totalSubRecords)
-        percent = num1 * (countSubRecord + (countRecord * totalSubRecords))
+        percent = 100 / (totalRecords * totalSubRecords) * (countSubRecord + (countRecord * totalSubRecords))
         LblPercentBar.Text = percent.ToString & " %"
 
         ' Aggiornamento tempi

@@ -104,10 +104,10 @@ Public Class NetworkConnection
         intPort = port
         ' Threading della connessione
         ' La connessione avviene su di un Thread separato 
-        Dim wait As New System.Threading.Thread(AddressOf StartConnection)
+        Dim startThread As New System.Threading.Thread(AddressOf StartConnection)
         ' Runs in the background so a pending connection does not keep the process alive on exit.
-        wait.IsBackground = True
-        wait.Start()
+        startThread.IsBackground = True
+        startThread.Start()
 
     End Sub
 
@@ -184,8 +184,8 @@ Public Class NetworkConnection
     ''' </remarks>
     Public Function Checksum(ByVal check As String) As String
         Dim ck As Integer = 0
-        Dim Ceck As Integer
-        Dim Cech As Integer
+        Dim lowDigit As Integer
+        Dim highDigit As Integer
         ' Calcolo checksum
         For c = 1 To check.Length
             ' XOR of the character codes. An empty string leaves ck = 0 and returns "00".
@@ -194,11 +194,11 @@ Public Class NetworkConnection
         ' Each nibble maps to 48-57 ('0'-'9'). Values past 57 jump by 7 to 'A'-'F', giving
         ' uppercase hex with the high nibble first. Example: "AB" gives 65 Xor 66 = 3, so "03". ck
         ' = 74 (4AH) gives "4A". The masks keep only the low byte of ck.
-        Ceck = (ck And 15) + 48
-        If Ceck > 57 Then Ceck += 7
-        Cech = (ck And 240) \ 16 + 48
-        If Cech > 57 Then Cech += 7
-        Return Chr(Cech) & Chr(Ceck)
+        lowDigit = (ck And 15) + 48
+        If lowDigit > 57 Then lowDigit += 7
+        highDigit = (ck And 240) \ 16 + 48
+        If highDigit > 57 Then highDigit += 7
+        Return Chr(highDigit) & Chr(lowDigit)
     End Function
 #End Region
 
@@ -328,12 +328,12 @@ Public Class NetworkConnection
 
     Private Sub StartConnection()
         '  Connessione su Thread Separato
-        Dim WaitTh As Threading.Thread = New System.Threading.Thread(AddressOf ConnectToClient)
-        WaitTh.IsBackground = True
-        WaitTh.Start()
+        Dim connectThread As Threading.Thread = New System.Threading.Thread(AddressOf ConnectToClient)
+        connectThread.IsBackground = True
+        connectThread.Start()
         ' Waits in 100 ms steps until ConnectToClient ends, then acts on the connectionStatus it
         ' left.
-        While WaitTh.IsAlive
+        While connectThread.IsAlive
             System.Threading.Thread.Sleep(100)
             System.Windows.Forms.Application.DoEvents()
         End While
