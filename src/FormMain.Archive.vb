@@ -161,17 +161,17 @@ Partial Public Class FormMain
         End Select
 
         Try
-            Dim ls As String() = GetType(FormMain).Assembly.GetManifestResourceNames
+            Dim resourceNames As String() = GetType(FormMain).Assembly.GetManifestResourceNames
             Dim indexFile As Integer = -1
             ' The manifest resource name is matched by suffix because it carries a namespace
             ' prefix.
-            For i As Integer = 0 To ls.Length - 1
-                If ls(i).EndsWith("Nuovo archivio.xml") = True Then
+            For i As Integer = 0 To resourceNames.Length - 1
+                If resourceNames(i).EndsWith("Nuovo archivio.xml") = True Then
                     indexFile = i
                     Exit For
                 End If
             Next
-            Dim file As System.IO.Stream = GetType(FormMain).Assembly.GetManifestResourceStream(ls(indexFile))
+            Dim file As System.IO.Stream = GetType(FormMain).Assembly.GetManifestResourceStream(resourceNames(indexFile))
             file.Position = 0
 
             Select Case table

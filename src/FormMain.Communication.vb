@@ -635,12 +635,12 @@ Or status = FREETXT_SENT Or status = FREETXT_GOT Then
         If descriptions.Length > descriptionRow Then command += descriptions(descriptionRow).Replace(vbLf, String.Empty)
         status = DESCRIPTION_SENDING
         Send(command, True)
-        Dim tempStr As String = FormTrasmissione.TextRecord
+        Dim recordText As String = FormTrasmissione.TextRecord
         ' Relies on TextRecord containing "  (", as set by WriteProduct. The text from there on is
         ' replaced.
-        tempStr = tempStr.Substring(0, tempStr.IndexOf("  ("))
-        tempStr += "  ( descrizioni riga " & CStr(descriptionRow + 1) & " )   trasmissione"
-        FormTrasmissione.TextRecord = tempStr
+        recordText = recordText.Substring(0, recordText.IndexOf("  ("))
+        recordText += "  ( descrizioni riga " & CStr(descriptionRow + 1) & " )   trasmissione"
+        FormTrasmissione.TextRecord = recordText
         FormTrasmissione.SubRecordCounter += 1
     End Sub
     Private Sub WriteCustomer(ByVal idRecord As Integer)

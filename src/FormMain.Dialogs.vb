@@ -30,11 +30,11 @@ Partial Public Class FormMain
 
         For cell As Integer = 0 To DataGridFreetext.ColumnCount - 1
             e.Graphics.DrawString(DataGridFreetext.Columns(cell).HeaderText, _printFontTitle, Brushes.Black, columnXPositions(cell), currentYPosition)
-            Dim txtBox As DataGridViewTextBoxColumn = DirectCast(DataGridFreetext.Columns(cell), DataGridViewTextBoxColumn)
+            Dim column As DataGridViewTextBoxColumn = DirectCast(DataGridFreetext.Columns(cell), DataGridViewTextBoxColumn)
             ' Every column must be a DataGridViewTextBoxColumn, or DirectCast throws. Width is the
             ' size of MaxInputLength "X" characters plus 10, e.g. MaxInputLength 5 gives the width
             ' of "XXXXX" + 10.
-            columnXPositions(cell + 1) = columnXPositions(cell) + e.Graphics.MeasureString("X".PadRight(txtBox.MaxInputLength, "X"c), _printFontNext).Width + 10
+            columnXPositions(cell + 1) = columnXPositions(cell) + e.Graphics.MeasureString("X".PadRight(column.MaxInputLength, "X"c), _printFontNext).Width + 10
         Next
 
         ' Subtracting the pen width puts the rule just under the text; the margin added after it

@@ -5,16 +5,8 @@ Partial Public Class FormMain
 #Region " Constants "
 
     Private Const DEFAULT_NAME As String = "Nuovo archivio"
-    ''' <summary>
-    ''' Keep the two extensions distinct, since files of the two kinds could not be told apart by
-    ''' extension otherwise.
-    ''' </summary>
     Private Const LA688_EXT As String = ".odcl"
     Private Const WPAN_EXT As String = ".odcw"
-    ''' <summary>
-    ''' These two Public Const strings are visible outside the form. Code compiled elsewhere keeps
-    ''' the old text until it is rebuilt.
-    ''' </summary>
     Public Const LA68801 As String = "Contapezzi"
     Public Const LA68802 As String = "Prezzo/Importo"
     ''' <summary>
@@ -42,9 +34,6 @@ Partial Public Class FormMain
     Private filePath As String
     Private fileName As String
     Private fileExt As String
-    ''' <summary>
-    ''' A Boolean starts as False, so fileSaved reads False until code sets it.
-    ''' </summary>
     Private fileSaved As Boolean
     Private currentTable As Integer
     Private downPressed As Boolean
@@ -69,10 +58,6 @@ Partial Public Class FormMain
     Public Const SCALE_NAME As Integer = 2
     Public Const SCALE_PRG As Integer = 3
     Public Const SCALE_EXP As Integer = 4
-    ''' <summary>
-    ''' TCP and UDP reuse 0 and 1, the same values as SERIAL and NETWORK, so an Integer alone cannot
-    ''' tell the two sets apart.
-    ''' </summary>
     Public Const TCP As Integer = 0
     Public Const UDP As Integer = 1
     ''' <summary>
@@ -126,11 +111,6 @@ Partial Public Class FormMain
     Private Const STX As String = ChrW(2)
     Private Const ACK As String = ChrW(6)
     Private Const NAK As String = ChrW(21)
-    ''' <summary>
-    ''' ETX and EOT are declared as Char and STX, ACK and NAK as String. This changes which
-    ''' overloads they bind to, such as String.Split(Char) compared with string concatenation, so
-    ''' changing a type can change which call gets chosen.
-    ''' </summary>
     Private Const ETX As Char = ChrW(3)
     Private Const EOT As Char = ChrW(4)
     Private Const VERIFY_INTERVAL As Integer = 10000
@@ -139,10 +119,6 @@ Partial Public Class FormMain
     Private comPort As String
     Private address As String
     Private tcpPort As Integer
-    ''' <summary>
-    ''' A String field starts as Nothing. In Visual Basic, &amp; and = treat Nothing as an empty
-    ''' string, but instance calls such as .Length on it throw NullReferenceException.
-    ''' </summary>
     Private rxBuffer As String
     Private status As Integer
     Private verifyTimeout As Integer
@@ -156,10 +132,6 @@ Partial Public Class FormMain
 
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' Because these are WithEvents fields, Handles clauses follow the object in the field.
-    ''' Assigning a new object moves the handlers to it and detaches them from the old one.
-    ''' </summary>
     Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
     Friend WithEvents FileMenuStrip As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents NewMenuStrip As System.Windows.Forms.ToolStripMenuItem
@@ -205,10 +177,6 @@ Partial Public Class FormMain
     Friend WithEvents SummaryMenuStrip As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutUsMenuStrip As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' A Windows Forms Timer raises Tick on the UI thread. Its handler can use controls directly,
-    ''' but the form does not respond while the handler runs.
-    ''' </summary>
     Friend WithEvents TimerApplication As System.Windows.Forms.Timer
     Friend WithEvents DataGridContextMenu As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents CutContextMenu As System.Windows.Forms.ToolStripMenuItem

@@ -30,7 +30,7 @@ Partial Class FormTrasmissione
         Me.GrbMain = New System.Windows.Forms.GroupBox()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
         Me.LblRecord = New System.Windows.Forms.Label()
-        Me.LblDecsrTransmission = New System.Windows.Forms.Label()
+        Me.LblDescrTransmission = New System.Windows.Forms.Label()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.LblDescrTime = New System.Windows.Forms.Label()
         Me.LblTime = New System.Windows.Forms.Label()
@@ -107,7 +107,7 @@ Partial Class FormTrasmissione
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel2.Controls.Add(Me.LblRecord, 1, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.LblDecsrTransmission, 2, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.LblDescrTransmission, 2, 0)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(20, 130)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
         Me.TableLayoutPanel2.RowCount = 1
@@ -127,18 +127,18 @@ Partial Class FormTrasmissione
         Me.LblRecord.TabIndex = 7
         Me.LblRecord.Text = "Prodotto"
         '
-        'LblDecsrTransmission
+        'LblDescrTransmission
         '
-        Me.LblDecsrTransmission.AutoEllipsis = True
-        Me.LblDecsrTransmission.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.LblDecsrTransmission.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.LblDecsrTransmission.ForeColor = System.Drawing.Color.White
-        Me.LblDecsrTransmission.Location = New System.Drawing.Point(76, 0)
-        Me.LblDecsrTransmission.Margin = New System.Windows.Forms.Padding(0)
-        Me.LblDecsrTransmission.Name = "LblDecsrTransmission"
-        Me.LblDecsrTransmission.Size = New System.Drawing.Size(569, 25)
-        Me.LblDecsrTransmission.TabIndex = 10
-        Me.LblDecsrTransmission.Text = "in corso..."
+        Me.LblDescrTransmission.AutoEllipsis = True
+        Me.LblDescrTransmission.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LblDescrTransmission.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.LblDescrTransmission.ForeColor = System.Drawing.Color.White
+        Me.LblDescrTransmission.Location = New System.Drawing.Point(76, 0)
+        Me.LblDescrTransmission.Margin = New System.Windows.Forms.Padding(0)
+        Me.LblDescrTransmission.Name = "LblDescrTransmission"
+        Me.LblDescrTransmission.Size = New System.Drawing.Size(569, 25)
+        Me.LblDescrTransmission.TabIndex = 10
+        Me.LblDescrTransmission.Text = "in corso..."
         '
         'TableLayoutPanel1
         '
@@ -347,7 +347,7 @@ Partial Class FormTrasmissione
     Friend WithEvents GrbMain As System.Windows.Forms.GroupBox
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents LblRecord As System.Windows.Forms.Label
-    Friend WithEvents LblDecsrTransmission As System.Windows.Forms.Label
+    Friend WithEvents LblDescrTransmission As System.Windows.Forms.Label
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents LblDescrTime As System.Windows.Forms.Label
     Friend WithEvents LblTime As System.Windows.Forms.Label
