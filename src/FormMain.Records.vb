@@ -141,9 +141,10 @@ Partial Public Class FormMain
             Dim row As DataRowView = ProductsBindingSource(id)
             row("Code") = fields(1)
             row("Name") = fields(2)
-            ' The terminal sends a dot as the decimal separator, whatever the machine's culture.
-            row("Tare") = Double.Parse(fields(3), Globalization.CultureInfo.InvariantCulture)
-            row("Price") = Double.Parse(fields(4), Globalization.CultureInfo.InvariantCulture)
+            ' The decimal separator may be a dot or a comma: both read the same whatever the
+            ' machine's culture.
+            row("Tare") = Double.Parse(fields(3).Replace(",", "."), Globalization.CultureInfo.InvariantCulture)
+            row("Price") = Double.Parse(fields(4).Replace(",", "."), Globalization.CultureInfo.InvariantCulture)
             row("Expiry") = CInt(fields(5))
             ' Only "C" maps to "Corpo". Any other value, including an empty one, becomes "Peso".
             If fields(6) = "C" Then
@@ -151,7 +152,7 @@ Partial Public Class FormMain
             Else
                 row("PerUnit") = "Peso"
             End If
-            row("UnitWeight") = Double.Parse(fields(7), Globalization.CultureInfo.InvariantCulture)
+            row("UnitWeight") = Double.Parse(fields(7).Replace(",", "."), Globalization.CultureInfo.InvariantCulture)
             row("Ean") = CInt(fields(8))
             ' "0" is shown as "Std". Any other code is stored as received.
             If fields(9) = "0" Then
