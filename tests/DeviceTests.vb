@@ -112,20 +112,21 @@ Public Class DeviceTests
                    Assert.Equal("Torino", Row(f.CustomersBindingSource, 1)("City"))
                    Assert.Equal("Verdura", Row(f.CategoriesBindingSource, 1)("Name"))
                    Assert.Equal("8-13", Row(f.FreetextBindingSource, 1)("Text"))
-                   ' A reply written with the decimal comma reads the same.
-                   Dim commaProduct As String = product.Replace("0.015", "0,025").Replace("3.20", "4,10").Replace("0.500", "0,250")
+                   ' Feeds the product's reply to the program as the scale sends it.
                    Ui.Set(f, "descriptionsEnabled", False)
-                   SelectRow(f, 0, 1)
-                   Ui.Set(f, "DataTransfer", True)
-                   Ui.Call(f, "DataReceived", ChrW(2) & "R" & commaProduct & ChrW(3) & CStr(Ui.Call(f, "CheckSum", "R" & commaProduct)) & ChrW(4))
+                   Dim receive = Sub(reply As String)
+                                     SelectRow(f, 0, 1)
+                                     Ui.Set(f, "DataTransfer", True)
+                                     Ui.Call(f, "DataReceived", ChrW(2) & "R" & reply & ChrW(3) & CStr(Ui.Call(f, "CheckSum", "R" & reply)) & ChrW(4))
+                                 End Sub
+                   ' A reply written with the decimal comma reads the same.
+                   receive(product.Replace("0.015", "0,025").Replace("3.20", "4,10").Replace("0.500", "0,250"))
                    Assert.Equal({0.025D, 4.1D, 0.25D}, {CDec(p("Tare")), CDec(p("Price")), CDec(p("UnitWeight"))})
                    ' Where the decimal separator is a dot, the product's reply reads the same.
                    Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
                    Try
-                       SelectRow(f, 0, 1)
-                       Ui.Set(f, "DataTransfer", True)
-                       Ui.Call(f, "DataReceived", ChrW(2) & "R" & product & ChrW(3) & CStr(Ui.Call(f, "CheckSum", "R" & product)) & ChrW(4))
+                       receive(product)
                    Finally
                        Threading.Thread.CurrentThread.CurrentCulture = culture
                    End Try
